@@ -1,0 +1,5 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents ckBoxOnlineCheckFileName As System.Windows.Forms.CheckBox
+End Class
