@@ -8,7 +8,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "OnlineCheck"
-    Private Property FileFormat As String
 
     Public Sub StartOnlineCheck()
         Try
@@ -233,8 +232,6 @@ Partial Public Class Form1
         End Try
 
     End Sub
-
-    Private Property RecordProcess As Process
 
     ''' <summary>
     ''' Builds and launches the recorder command line from the current selections and the settings

@@ -142,6 +142,30 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Delegate Sub VoidCallback()
+
+    ''' <summary>
+    ''' Opens the command shell that the Stream tab's Start writes its command to. Every line the
+    ''' shell prints goes to the Command Log on the form's thread.
+    ''' </summary>
+    Private Sub StartCMD()
+        RecordProcess = New Process()
+        RecordProcess.StartInfo.FileName = "cmd.exe"
+        RecordProcess.StartInfo.UseShellExecute = False
+        RecordProcess.StartInfo.CreateNoWindow = True
+        RecordProcess.StartInfo.RedirectStandardInput = True
+        RecordProcess.StartInfo.RedirectStandardOutput = True
+        RecordProcess.Start()
+        RecordProcess.BeginOutputReadLine()
+    End Sub
+
+    Private Sub RecordProcess_OutputDataReceived(sender As Object, e As DataReceivedEventArgs) Handles RecordProcess.OutputDataReceived
+        Dim context As New ProcessOutputContext()
+        context.Owner = Me
+        context.ReceivedArgs = e
+        Me.Invoke(New VoidCallback(AddressOf context.AppendOutputLine))
+    End Sub
+
     ''' <summary>
     ''' Each helper appends one fixed line. The caller picks the English or German variant.
     ''' </summary>

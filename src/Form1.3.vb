@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        CheckApplicationName()
         StartCMD()
 
         cbStreamLocation.Text = My.Settings.letzteQuelleStream

@@ -5,8 +5,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Property RecordProcess As Process
-
     Public Sub CheckApplicationName()
 
         Dim filename As String = Path.GetFileName(Application.ExecutablePath)
@@ -420,6 +418,44 @@ Partial Public Class Form1
             End If
 
         End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes the engine's command for the chosen source, name and quality to the command shell, so
+    ''' that its output shows in the Command Log. The player comes from the player= line of
+    ''' xstreamloaderrc.
+    ''' </summary>
+    Private Sub StartLivestreamer()
+
+        Dim strLivestreamer As String = INI_ReadValueFromFile("Livestreamer", "livestreamer", tbLivestreamerPath.Text, ".\config.ini")
+        Dim streamLocation As String = cbStreamLocation.Text
+        Dim streamName As String = Regex.Replace(Trim(cbStreamName.Text), "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
+
+        Select Case streamLocation
+            Case "Dailymotion" : streamLocation = "https://www.dailymotion.com/video/"
+            Case "Gaming.Youtube" : streamLocation = "https://gaming.youtube.com/watch?v="
+            Case "Smashcast" : streamLocation = "https://www.hitbox.tv/"
+            Case "Twitch" : streamLocation = "https://www.twitch.tv/"
+            Case "Youtube" : streamLocation = "https://www.youtube.com/watch?v="
+            Case "MLG.tv" : streamLocation = "http://tv.majorleaguegaming.com/channel/"
+        End Select
+
+        ' With a custom source the name is the whole URL.
+        If ckBoxCustomSourceStream.Checked = True Then
+            streamLocation = ""
+        End If
+
+        Select Case cbQualityStream.Text
+            Case "gering", "low" : QualityFromStream = "worst"
+            Case "mittel" : QualityFromStream = "medium"
+            Case "hoch" : QualityFromStream = "high"
+            Case "sehr hoch", "very high" : QualityFromStream = "best"
+            Case "" : QualityFromStream = "source"
+            Case Else : QualityFromStream = cbQualityStream.Text
+        End Select
+
+        RecordProcess.StandardInput.WriteLine(ControlChars.Quote & strLivestreamer & ControlChars.Quote & " --config xstreamloaderrc " & My.Settings.livestreamerrc & streamLocation & streamName & " " & QualityFromStream)
 
     End Sub
 

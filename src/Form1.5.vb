@@ -3,8 +3,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Property RecordProcess As Process
-    Private Property FileFormat As String
 
 
     ''' <summary>
