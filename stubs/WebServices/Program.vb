@@ -35,10 +35,7 @@ Module Program
             Using client
                 Dim plain As NetworkStream = client.GetStream()
                 Dim connect As String = ReadHead(plain)
-                If Not connect.StartsWith("CONNECT ") Then
-                    Send(plain, "400 Bad Request", "only CONNECT")
-                    Return
-                End If
+                If Not connect.StartsWith("CONNECT ") Then Return
                 Dim established As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
                 plain.Write(established, 0, established.Length)
                 Using tls As New SslStream(plain)

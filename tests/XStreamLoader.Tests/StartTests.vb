@@ -1,0 +1,23 @@
+Imports X_StreamLoader
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartsInTheLanguageOfConfigIniAndReadsThePathsBack()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm("deutsch")
+                 Try
+                     Assert.Equal("deutsch", Settings.Sprache)
+                     Assert.Equal("ID eintragen:", form.Label1.Text)
+                     Assert.Equal("Einstellungen", form.TabPage3.Text)
+                     Assert.Equal(Tool("streamlink"), form.tbLivestreamerPath.Text)
+                     Assert.Equal(Tool("browser"), form.tbBrowserPath.Text)
+                     Assert.Equal(Tool("player"), form.tbVideoPlayerPath.Text)
+                     Assert.Empty(Messages)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+End Class
