@@ -430,7 +430,7 @@ Partial Public Class Form1
 
         Dim strLivestreamer As String = INI_ReadValueFromFile("Livestreamer", "livestreamer", tbLivestreamerPath.Text, ".\config.ini")
         Dim streamLocation As String = cbStreamLocation.Text
-        Dim streamName As String = Regex.Replace(Trim(cbStreamName.Text), "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
+        Dim streamName As String = Trim(Regex.Replace(cbStreamName.Text, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase))
 
         Select Case streamLocation
             Case "Dailymotion" : streamLocation = "https://www.dailymotion.com/video/"

@@ -132,11 +132,15 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Starts the program's window afresh as a user would find it: default settings, config.ini
+    ''' Starts the program's window afresh as a user would find it: default settings, no favourites, config.ini
     ''' with the language and the engine, browser, youtube-dl and record paths, and xstreamloaderrc.
     ''' </summary>
-    Public Function OpenForm(Optional language As String = "english", Optional extraConfig As String = "") As Form1
+    Public Function OpenForm(Optional language As String = "english", Optional extraConfig As String = "", Optional keepFavourites As Boolean = False) As Form1
         Settings.Reload()
+        If Not keepFavourites Then
+            File.Delete(Path.Combine(Folder, "favorites.txt"))
+            File.Delete(Path.Combine(Folder, "favorites_games.txt"))
+        End If
         Messages.Clear()
         AnswerNo = False
         Directory.CreateDirectory(Path.Combine(Folder, "records"))
@@ -155,6 +159,7 @@ Public Module Harness
     ''' <summary>Closes the window and the command shell it opened.</summary>
     Public Sub CloseForm(form As Form1)
         Dim shell As Process = CType(GetType(Form1).GetProperty("RecordProcess", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), Process)
+        shell.CancelOutputRead()
         If Not shell.HasExited Then shell.Kill()
         form.Close()
         form.Dispose()

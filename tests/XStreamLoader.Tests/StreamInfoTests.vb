@@ -1,0 +1,57 @@
+Imports X_StreamLoader
+
+''' <summary>Stream info from the info service (the stand-in's streaminfo.txt).</summary>
+Public Class StreamInfoTests
+
+    <Fact>
+    Public Sub TwitchStreamShowsTitleDescriptionAndViewersInTheChosenLanguage()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm("deutsch")
+                 Try
+                     form.cbStreamLocation.Text = "Twitch"
+                     form.cbStreamName.Text = "teststream"
+                     Raise(form, "btnSend_Click")
+                     Assert.Equal("Titel: Chess Openings ( online )", form.lblSpielTitel.Text)
+                     Assert.Equal("Beschreibung: Evening games", form.lblBeschreibung.Text)
+                     Assert.Equal("Zuseher: 1234", form.lblViewer.Text)
+                     Assert.True(form.tmrCheckInfoTwitch.Enabled)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub YoutubeVideoShowsItsInfo()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm()
+                 Try
+                     form.cbStreamLocation.Text = "Youtube"
+                     form.cbStreamName.Text = "videoid"
+                     Raise(form, "btnSend_Click")
+                     Assert.Equal("Title: Tutorial", form.lblSpielTitel.Text)
+                     Assert.Equal("Viewer: 78", form.lblViewer.Text)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StatusErrorStopsThePolling()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm()
+                 Try
+                     form.cbStreamLocation.Text = "Twitch"
+                     form.cbStreamName.Text = "nosuchstream"
+                     Raise(form, "btnSend_Click")
+                     Assert.True(form.tmrCheckInfoTwitch.Enabled)
+                     Raise(form, "tmrCheckInfoTwitch_Tick")
+                     Assert.False(form.tmrCheckInfoTwitch.Enabled)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+End Class
