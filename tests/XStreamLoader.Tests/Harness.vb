@@ -105,9 +105,9 @@ Public Module Harness
     End Function
 
     ''' <summary>Calls one of the form's private event handlers, as its control would.</summary>
-    Public Sub Raise(form As Form1, handler As String, Optional e As EventArgs = Nothing)
+    Public Sub Raise(form As Form1, handler As String, Optional e As EventArgs = Nothing, Optional sender As Object = Nothing)
         Dim method As MethodInfo = GetType(Form1).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        method.Invoke(form, New Object() {form, If(e, EventArgs.Empty)})
+        method.Invoke(form, New Object() {If(sender, form), If(e, EventArgs.Empty)})
     End Sub
 
     ''' <summary>
@@ -135,13 +135,10 @@ Public Module Harness
     ''' Starts the program's window afresh as a user would find it: default settings, no favourites, config.ini
     ''' with the language and the engine, browser, youtube-dl and record paths, and xstreamloaderrc.
     ''' </summary>
-    Public Function OpenForm(Optional language As String = "english", Optional extraConfig As String = "", Optional keepFavourites As Boolean = False) As Form1
-        Settings.Reload()
-        If Not keepFavourites Then
-            File.Delete(Path.Combine(Folder, "favorites.txt"))
-            File.Delete(Path.Combine(Folder, "favorites_games.txt"))
-        End If
-        Messages.Clear()
+    Public Function OpenForm(Optional language As String = "english") As Form1
+        File.Delete(Path.Combine(Folder, "favorites.txt"))
+        File.Delete(Path.Combine(Folder, "favorites_games.txt"))
+        File.Delete(Path.Combine(Folder, "dl-urls.txt"))
         AnswerNo = False
         Directory.CreateDirectory(Path.Combine(Folder, "records"))
         File.WriteAllText(Path.Combine(Folder, "config.ini"),
@@ -149,8 +146,15 @@ Public Module Harness
                           "[Livestreamer]" & vbCrLf & "livestreamer=" & Tool("streamlink") & vbCrLf &
                           "[Browser]" & vbCrLf & "browser=" & Tool("browser") & vbCrLf &
                           "[Youtube-DL]" & vbCrLf & "youtube-dl=" & Tool("youtube-dl") & vbCrLf &
-                          "[RecordPath]" & vbCrLf & "path=" & Path.Combine(Folder, "records") & "/" & vbCrLf & extraConfig)
+                          "[RecordPath]" & vbCrLf & "path=" & Path.Combine(Folder, "records") & "/" & vbCrLf)
         File.WriteAllText(Path.Combine(Folder, "xstreamloaderrc"), "player=" & Tool("player") & vbCrLf & "rtmpdump=" & Tool("rtmpdump") & vbCrLf)
+        Return Reopen()
+    End Function
+
+    ''' <summary>Starts the program's window again from the files the last one left.</summary>
+    Public Function Reopen() As Form1
+        Settings.Reload()
+        Messages.Clear()
         Dim form As New Form1()
         form.Show()
         Return form

@@ -1,0 +1,41 @@
+Imports X_StreamLoader
+
+''' <summary>The Help tab's update check, and dropping text into the boxes.</summary>
+Public Class HelpTests
+
+    <Fact>
+    Public Sub CheckUpdateAsksTheUpdateService()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm("deutsch")
+                 Try
+                     Raise(form, "btnUpdate_Click_1")
+                     Assert.Equal({"Aktuelle Version ist installiert."}, Messages)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedTextFillsItsBoxAndOtherDataIsRefused()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm()
+                 Try
+                     Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "SomeChannel"), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+                     Raise(form, "cbStreamName_DragEnter", text)
+                     Assert.Equal(DragDropEffects.Copy, text.Effect)
+                     Raise(form, "cbStreamName_DragDrop", text)
+                     Assert.Equal("SomeChannel", form.cbStreamName.Text)
+                     Raise(form, "tbUserFavorites_DragDrop", text)
+                     Assert.Equal("SomeChannel", form.tbUserFavorites.Text)
+
+                     Dim picture As New DragEventArgs(New DataObject(DataFormats.Bitmap, New Drawing.Bitmap(1, 1)), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+                     Raise(form, "tbSpielFavoritenUrl_DragEnter", picture)
+                     Assert.Equal(DragDropEffects.None, picture.Effect)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+End Class

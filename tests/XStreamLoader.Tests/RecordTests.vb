@@ -1,0 +1,65 @@
+Imports X_StreamLoader
+
+''' <summary>The Record tab: the engine, youtube-dl and the URL list.</summary>
+Public Class RecordTests
+
+    <Fact>
+    Public Sub TheEngineRecordsToTheRecordFolderAndStopEndsIt()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm("deutsch")
+                 Try
+                     Tool("streamlink", keepsRunning:=True)
+                     form.cbRecordLocation.Text = "Twitch"
+                     form.cbRecordName.Text = "SomeChannel [EN]"
+                     form.cbQualityRecord.Text = "hoch"
+                     form.ckBoxOwnRecordFileName.Checked = True
+                     form.tbOwnRecordFileName.Text = "Late show: 1"
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Matches("^--config xstreamloaderrc https://www.twitch.tv/SomeChannel high -o " & Folder & "/records/Late_show__1_\d\d_\d\d_\d{4}__\d\d-\d\d-\d\d#\d\d\.avi -f$", ToolArgs("streamlink"))
+                     Dim recorder As Process = Process.GetProcessById(Settings.ManualRecordPID)
+                     Raise(form, "btnStopRecord_Click")
+                     Assert.True(recorder.WaitForExit(5000))
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub YoutubeDlDownloadsWithTheChosenOption()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm()
+                 Try
+                     form.ckBoxUseYoutubeDL.Checked = True
+                     form.cbRecordLocation.Text = "Youtube"
+                     form.cbRecordName.Text = "abc123"
+                     form.cbYoutubeDLQualityRecord.Text = "-f best"
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Equal("-f best --output " & Folder & "/records/%(title)s_%(id)s.%(ext)s https://www.youtube.com/watch?v=abc123", ToolArgs("youtube-dl"))
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheUrlListIsCreatedAndHandedToYoutubeDl()
+        OnUi(Sub()
+                 Dim form As Form1 = OpenForm()
+                 Try
+                     form.ckBoxUrlFile.Checked = True
+                     form.cbYoutubeDLQualityRecord.Text = ""
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Equal({"The file 'dl-urls.txt' could not be found!" & vbCrLf & vbCrLf & "Please create it in mainfolder."}, Messages)
+
+                     Raise(form, "LinkLabel7_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+                     Assert.True(File.Exists(Path.Combine(Folder, "dl-urls.txt")))
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Equal("-a dl-urls.txt --output " & Folder & "/records/%(title)s_%(id)s.%(ext)s", ToolArgs("youtube-dl"))
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
+End Class
