@@ -71,8 +71,7 @@ Dim text As String = tbUserFavorites.Text
     End Sub
     
 ''' <summary>
-''' Enter adds the name like the add button. This path shows only the German message and does not
-''' touch cbRecordNameOnlineCheck.
+''' Enter adds the name like the add button. This path shows only the German message.
 ''' </summary>
 Private Sub tbUserFavorites_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tbUserFavorites.KeyDown
     If e.KeyData = Keys.Enter Then
@@ -116,6 +115,12 @@ Private Sub tbUserFavorites_KeyDown(ByVal sender As System.Object, ByVal e As Sy
     Try
         cbAufnahmeID.Items.Clear()
         cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+    Catch ex As Exception
+    End Try
+
+    Try
+        cbRecordNameOnlineCheck.Items.Clear()
+        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
     Catch ex As Exception
     End Try
     End If

@@ -16,10 +16,10 @@ Public Class FavouritesTests
                      Raise(form, "btnAddUserFavorits_Click")
                      form.tbUserFavorites.Text = "Beta"
                      Raise(form, "tbUserFavorites_KeyDown", New KeyEventArgs(Keys.Enter))
+                     Assert.Equal({"Alpha", "Beta"}, form.cbRecordNameOnlineCheck.Items.Cast(Of String)())
                      form.tbUserFavorites.Text = "Gamma"
                      Raise(form, "btnAddUserFavorits_Click")
                      Assert.Equal({"Alpha", "Beta", "Gamma"}, FavoritesTxt())
-                     Assert.Equal({"Alpha", "Beta", "Gamma"}, form.cbRecordNameOnlineCheck.Items.Cast(Of String)())
 
                      form.tbUserFavorites.Text = "Beta"
                      Raise(form, "btnAddUserFavorits_Click")
