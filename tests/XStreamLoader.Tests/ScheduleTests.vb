@@ -9,6 +9,8 @@ Public Class ScheduleTests
                  Dim form As Form1 = OpenForm()
                  Try
                      Tool("streamlink", keepsRunning:=True)
+                     ' Away from the minute's start, which Save's second 00 would match.
+                     WaitFor(Function() Date.Now.Second >= 2 AndAlso Date.Now.Second <= 54)
                      Dim start As Date = Date.Now.AddSeconds(2)
                      form.tbRecordTag.Text = start.ToString("dd")
                      form.tbRecordMonat.Text = start.ToString("MM")
