@@ -9,9 +9,7 @@ Public Class FavouritesTests
 
     <Fact>
     Public Sub FavouritesAreAddedEditedDeletedAndKeptForTheNextStart()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.tbUserFavorites.Text = " Alpha "
                      Raise(form, "btnAddUserFavorits_Click")
                      form.tbUserFavorites.Text = "Beta"
@@ -40,17 +38,11 @@ Public Class FavouritesTests
                      Raise(form, "btnResetSelectedFavorits_Click")
                      Assert.Equal("", form.tbUserFavorites.Text)
                      Assert.Equal(-1, form.lbUserFavoritesList.SelectedIndex)
-                 Finally
-                     CloseForm(form)
-                 End Try
-                 form = Reopen()
-                 Try
+                 End Sub)
+        WithForm(Sub(form)
                      Assert.Equal({"Beta", "Gamma"}, form.lbUserFavoritesList.Items.Cast(Of String)())
                      Assert.Equal({"Beta", "Gamma"}, form.cbAufnahmeID.Items.Cast(Of String)())
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, reopen:=True)
     End Sub
 
 End Class

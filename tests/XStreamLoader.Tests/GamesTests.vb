@@ -5,9 +5,7 @@ Public Class GamesTests
 
     <Fact>
     Public Sub GamesAreAddedEditedOpenedDeletedAndKeptForTheNextStart()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbSpielFavoritenPlattform.SelectedItem = "Twitch"
                      Assert.Equal("https://www.twitch.tv/directory/game/", form.tbSpielFavoritenUrl.Text)
                      form.tbSpielFavoritenTitel.Text = "Chess"
@@ -20,11 +18,8 @@ Public Class GamesTests
                      Raise(form, "btnSpielFavoritenReset_Click")
                      Assert.Equal("http://", form.tbSpielFavoritenUrl.Text)
                      Assert.Equal("", form.tbSpielFavoritenTitel.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-                 form = Reopen()
-                 Try
+                 End Sub)
+        WithForm(Sub(form)
                      Assert.Equal({"Chess", "Racing"}, form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text))
                      Dim chess As ListViewItem = form.ListView1.Items(0)
                      form.TabControl1.SelectedTab = form.TabPage6
@@ -38,16 +33,10 @@ Public Class GamesTests
                      chess.Selected = True
                      Raise(form, "btnSpielFavoritenDelete_Click")
                      Assert.Equal({"Racing"}, form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text))
-                 Finally
-                     CloseForm(form)
-                 End Try
-                 form = Reopen()
-                 Try
+                 End Sub, reopen:=True)
+        WithForm(Sub(form)
                      Assert.Equal(1, form.ListView1.Items.Count)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, reopen:=True)
     End Sub
 
 End Class

@@ -135,7 +135,7 @@ Public Module Harness
     ''' Starts the program's window afresh as a user would find it: default settings, no favourites, config.ini
     ''' with the language and the engine, browser, youtube-dl and record paths, and xstreamloaderrc.
     ''' </summary>
-    Public Function OpenForm(Optional language As String = "english") As Form1
+    Private Function OpenForm(Optional language As String = "english") As Form1
         File.Delete(Path.Combine(Folder, "favorites.txt"))
         File.Delete(Path.Combine(Folder, "favorites_games.txt"))
         File.Delete(Path.Combine(Folder, "dl-urls.txt"))
@@ -152,7 +152,7 @@ Public Module Harness
     End Function
 
     ''' <summary>Starts the program's window again from the files the last one left.</summary>
-    Public Function Reopen() As Form1
+    Private Function Reopen() As Form1
         Settings.Reload()
         Messages.Clear()
         Dim form As New Form1()
@@ -160,8 +160,23 @@ Public Module Harness
         Return form
     End Function
 
+    ''' <summary>
+    ''' Runs a test's steps on a window opened afresh, or again from the files the last one left,
+    ''' and closes it afterwards.
+    ''' </summary>
+    Public Sub WithForm(steps As Action(Of Form1), Optional language As String = "english", Optional reopen As Boolean = False)
+        OnUi(Sub()
+                 Dim form As Form1 = If(reopen, Harness.Reopen(), OpenForm(language))
+                 Try
+                     steps(form)
+                 Finally
+                     CloseForm(form)
+                 End Try
+             End Sub)
+    End Sub
+
     ''' <summary>Closes the window and the command shell it opened.</summary>
-    Public Sub CloseForm(form As Form1)
+    Private Sub CloseForm(form As Form1)
         Dim shell As Process = CType(GetType(Form1).GetProperty("RecordProcess", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), Process)
         shell.CancelOutputRead()
         If Not shell.HasExited Then shell.Kill()

@@ -5,22 +5,15 @@ Public Class HelpTests
 
     <Fact>
     Public Sub CheckUpdateAsksTheUpdateService()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm("deutsch")
-                 Try
+        WithForm(Sub(form)
                      Raise(form, "btnUpdate_Click_1")
                      Assert.Equal({"Aktuelle Version ist installiert."}, Messages)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, "deutsch")
     End Sub
 
     <Fact>
     Public Sub DroppedTextFillsItsBoxAndOtherDataIsRefused()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "SomeChannel"), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
                      Raise(form, "cbStreamName_DragEnter", text)
                      Assert.Equal(DragDropEffects.Copy, text.Effect)
@@ -32,10 +25,7 @@ Public Class HelpTests
                      Dim picture As New DragEventArgs(New DataObject(DataFormats.Bitmap, New Drawing.Bitmap(1, 1)), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
                      Raise(form, "tbSpielFavoritenUrl_DragEnter", picture)
                      Assert.Equal(DragDropEffects.None, picture.Effect)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

@@ -5,9 +5,7 @@ Public Class OnlineCheckTests
 
     <Fact>
     Public Sub AWellFormedKeyIsRefusedAndTheInputsUnlock()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbRecordNameOnlineCheck.Text = "teststream"
                      form.cbAufnahmePlattformOnlineCheck.Text = "Twitch"
                      form.cbQualityAufnahmeOnlineCheck.Text = "high"
@@ -21,17 +19,12 @@ Public Class OnlineCheckTests
                      Assert.True(form.btnStartOnlineCheck.Enabled)
                      Assert.True(form.tbOnlineCheckKey.Enabled)
                      Assert.True(form.cbRecordNameOnlineCheck.Enabled)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ShortKeyOrUrlAsNameStartsNoCheck()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbRecordNameOnlineCheck.Text = "teststream"
                      form.tbOnlineCheckKey.Text = "SHORTKEY"
                      Raise(form, "Button1_Click")
@@ -41,17 +34,12 @@ Public Class OnlineCheckTests
                      Raise(form, "btnStartOnlineCheck_Click")
                      Assert.Equal("teststream", form.cbRecordNameOnlineCheck.Text)
                      Assert.StartsWith("Url's like http:// or www. removed!", form.lblOnlineCheckInfo.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub AnOnlineStreamIsRecordedAndTheRetryTimerLogsTheRecording()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      Tool("streamlink", keepsRunning:=True)
                      form.cbAufnahmePlattformOnlineCheck.Text = "Twitch"
                      form.cbQualityAufnahmeOnlineCheck.Text = "720p"
@@ -64,10 +52,7 @@ Public Class OnlineCheckTests
                      Raise(form, "tmrOnlineCheckRetry_Tick")
                      Assert.StartsWith("Recording activ: ", form.rtbOCRLog.Text)
                      Process.GetProcessById(Settings.OnlineCheckPID).Kill()
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

@@ -5,9 +5,7 @@ Public Class RecordTests
 
     <Fact>
     Public Sub TheEngineRecordsToTheRecordFolderAndStopEndsIt()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm("deutsch")
-                 Try
+        WithForm(Sub(form)
                      Tool("streamlink", keepsRunning:=True)
                      form.cbRecordLocation.Text = "Twitch"
                      form.cbRecordName.Text = "SomeChannel [EN]"
@@ -19,34 +17,24 @@ Public Class RecordTests
                      Dim recorder As Process = Process.GetProcessById(Settings.ManualRecordPID)
                      Raise(form, "btnStopRecord_Click")
                      Assert.True(recorder.WaitForExit(5000))
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, "deutsch")
     End Sub
 
     <Fact>
     Public Sub YoutubeDlDownloadsWithTheChosenOption()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.ckBoxUseYoutubeDL.Checked = True
                      form.cbRecordLocation.Text = "Youtube"
                      form.cbRecordName.Text = "abc123"
                      form.cbYoutubeDLQualityRecord.Text = "-f best"
                      Raise(form, "btnStartRecord_Click")
                      Assert.Equal("-f best --output " & Folder & "/records/%(title)s_%(id)s.%(ext)s https://www.youtube.com/watch?v=abc123", ToolArgs("youtube-dl"))
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub TheUrlListIsCreatedAndHandedToYoutubeDl()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.ckBoxUrlFile.Checked = True
                      form.cbYoutubeDLQualityRecord.Text = ""
                      Raise(form, "btnStartRecord_Click")
@@ -56,10 +44,7 @@ Public Class RecordTests
                      Assert.True(File.Exists(Path.Combine(Folder, "dl-urls.txt")))
                      Raise(form, "btnStartRecord_Click")
                      Assert.Equal("-a dl-urls.txt --output " & Folder & "/records/%(title)s_%(id)s.%(ext)s", ToolArgs("youtube-dl"))
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

@@ -5,9 +5,7 @@ Public Class ScheduleTests
 
     <Fact>
     Public Sub TheTimerStartsThePlannedRecordingAndStopsItAtTheEnd()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      Tool("streamlink", keepsRunning:=True)
                      ' Away from the minute's start, which Save's second 00 would match.
                      WaitFor(Function() Date.Now.Second >= 2 AndAlso Date.Now.Second <= 54)
@@ -45,27 +43,19 @@ Public Class ScheduleTests
                      Raise(form, "btnAufnahmeLöschen_Click")
                      Assert.Equal("", Settings.AufnahmeTag)
                      Assert.Equal("", form.tbAufnahmeID.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub TheDateBoxesTakeDigitsOnly()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      Dim letter As New KeyEventArgs(Keys.A)
                      Raise(form, "tbRecordMinuteEnde_KeyDown", letter)
                      Assert.True(letter.SuppressKeyPress)
                      Dim digit As New KeyEventArgs(Keys.D7)
                      Raise(form, "tbRecordMinuteEnde_KeyDown", digit)
                      Assert.False(digit.SuppressKeyPress)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

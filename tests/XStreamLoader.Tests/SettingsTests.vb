@@ -9,9 +9,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub ChosenPathsAreWrittenAndReadBackAtTheNextStart()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      ChosenPath = Tool("vlc")
                      Raise(form, "btnAddVideoPlayerPath_Click")
                      ChosenPath = Tool("rtmpdump2")
@@ -27,27 +25,19 @@ Public Class SettingsTests
                      Raise(form, "btnAddYoutubeDLPath_Click")
                      Assert.Contains("browser=" & Tool("firefox"), ConfigIni())
                      Assert.Contains("youtube-dl=" & Tool("yt-dlp"), ConfigIni())
-                 Finally
-                     CloseForm(form)
-                 End Try
-                 form = Reopen()
-                 Try
+                 End Sub)
+        WithForm(Sub(form)
                      Assert.Equal(Tool("vlc"), form.tbVideoPlayerPath.Text)
                      Assert.Equal(Tool("rtmpdump2"), form.tbrtmpdumpPath.Text)
                      Assert.Equal(Tool("firefox"), form.tbBrowserPath.Text)
                      Assert.Equal(Tool("streamlink.exe"), form.tbLivestreamerPath.Text)
                      Assert.Equal(Tool("yt-dlp"), form.tbYoutubeDLPath.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, reopen:=True)
     End Sub
 
     <Fact>
     Public Sub ARecordFolderWithASpaceIsRefused()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      ChosenPath = Path.Combine(Folder, "my records")
                      Raise(form, "btnSaveRecordPath_Click")
                      Assert.Equal({"Please select a folder without spaces in name!"}, Messages)
@@ -55,34 +45,23 @@ Public Class SettingsTests
                      ChosenPath = Path.Combine(Folder, "records")
                      Raise(form, "btnSaveRecordPath_Click")
                      Assert.Contains("path=" & ChosenPath & "\" & vbCrLf, ConfigIni())
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub DockingLivestreamerrcAndLanguageLastToTheNextStart()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.ckBoxsetForeground.Checked = True
                      form.ckBoxLoadlivestreamerrc.Checked = True
                      form.cbLanguage.Text = "deutsch"
                      Assert.Contains("language=deutsch", ConfigIni())
-                 Finally
-                     CloseForm(form)
-                 End Try
-                 form = Reopen()
-                 Try
+                 End Sub)
+        WithForm(Sub(form)
                      Assert.True(form.TopMost)
                      Assert.True(form.ckBoxLoadlivestreamerrc.Checked)
                      Assert.Equal("--config livestreamerrc ", Settings.livestreamerrc)
                      Assert.Equal("Einstellungen", form.TabPage3.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, reopen:=True)
     End Sub
 
 End Class

@@ -4,9 +4,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartsInTheLanguageOfConfigIniAndReadsThePathsBack()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm("deutsch")
-                 Try
+        WithForm(Sub(form)
                      Assert.Equal("deutsch", Settings.Sprache)
                      Assert.Equal("ID eintragen:", form.Label1.Text)
                      Assert.Equal("Einstellungen", form.TabPage3.Text)
@@ -14,10 +12,7 @@ Public Class StartTests
                      Assert.Equal(Tool("browser"), form.tbBrowserPath.Text)
                      Assert.Equal(Tool("player"), form.tbVideoPlayerPath.Text)
                      Assert.Empty(Messages)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, "deutsch")
     End Sub
 
 End Class

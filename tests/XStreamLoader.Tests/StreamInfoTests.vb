@@ -5,9 +5,7 @@ Public Class StreamInfoTests
 
     <Fact>
     Public Sub TwitchStreamShowsTitleDescriptionAndViewersInTheChosenLanguage()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm("deutsch")
-                 Try
+        WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "teststream"
                      Raise(form, "btnSend_Click")
@@ -15,43 +13,30 @@ Public Class StreamInfoTests
                      Assert.Equal("Beschreibung: Evening games", form.lblBeschreibung.Text)
                      Assert.Equal("Zuseher: 1234", form.lblViewer.Text)
                      Assert.True(form.tmrCheckInfoTwitch.Enabled)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, "deutsch")
     End Sub
 
     <Fact>
     Public Sub YoutubeVideoShowsItsInfo()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Youtube"
                      form.cbStreamName.Text = "videoid"
                      Raise(form, "btnSend_Click")
                      Assert.Equal("Title: Tutorial", form.lblSpielTitel.Text)
                      Assert.Equal("Viewer: 78", form.lblViewer.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub StatusErrorStopsThePolling()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "nosuchstream"
                      Raise(form, "btnSend_Click")
                      Assert.True(form.tmrCheckInfoTwitch.Enabled)
                      Raise(form, "tmrCheckInfoTwitch_Tick")
                      Assert.False(form.tmrCheckInfoTwitch.Enabled)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class

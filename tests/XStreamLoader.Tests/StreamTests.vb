@@ -5,41 +5,29 @@ Public Class StreamTests
 
     <Fact>
     Public Sub StartRunsTheEngineInTheShellAndTheCommandLogShowsItsOutput()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "SomeChannel [EN]"
                      form.cbQualityStream.Text = "very high"
                      Raise(form, "btnSend_Click")
                      Assert.True(WaitFor(Function() form.rtbLogWindow.Text.Contains("--config xstreamloaderrc https://www.twitch.tv/SomeChannel best")), form.rtbLogWindow.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub CustomSourceTakesTheNameAsTheWholeUrlAndMapsGermanQuality()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm("deutsch")
-                 Try
+        WithForm(Sub(form)
                      form.ckBoxCustomSourceStream.Checked = True
                      form.cbStreamName.Text = "https://video.example/live"
                      form.cbQualityStream.Text = "gering"
                      Raise(form, "btnSend_Click")
                      Assert.True(WaitFor(Function() form.rtbLogWindow.Text.Contains("xstreamloaderrc https://video.example/live worst")), form.rtbLogWindow.Text)
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub, "deutsch")
     End Sub
 
     <Fact>
     Public Sub ChatOpensThePlatformsChatInTheBrowserAndTheStarAddsAFavourite()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "SomeChannel"
                      form.ckBoxChat.Checked = True
@@ -49,17 +37,12 @@ Public Class StreamTests
                      Raise(form, "btnStarFavoritsStream_Click")
                      Assert.Equal({"SomeChannel"}, File.ReadAllLines(Path.Combine(Folder, "favorites.txt")))
                      Assert.Contains("SomeChannel", form.cbRecordName.Items.Cast(Of String)())
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ALinkInTheLogOpensTheBrowserAndTheCopyMenuCopiesTheSelection()
-        OnUi(Sub()
-                 Dim form As Form1 = OpenForm()
-                 Try
+        WithForm(Sub(form)
                      Raise(form, "rtbLogWindow_LinkClicked", New LinkClickedEventArgs("https://www.twitch.tv/somechannel"))
                      Assert.Equal("https://www.twitch.tv/somechannel", ToolArgs("browser"))
 
@@ -73,10 +56,7 @@ Public Class StreamTests
                      GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(menu, {New ToolStripItemClickedEventArgs(menu.Items(0))})
                      menu.Close()
                      Assert.True(WaitFor(Function() Clipboard.GetText() = "No playable"), Clipboard.GetText())
-                 Finally
-                     CloseForm(form)
-                 End Try
-             End Sub)
+                 End Sub)
     End Sub
 
 End Class
