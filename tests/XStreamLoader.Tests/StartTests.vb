@@ -15,4 +15,13 @@ Public Class StartTests
                  End Sub, "deutsch")
     End Sub
 
+    <Fact>
+    Public Sub AMissingXstreamloaderrcIsNamedInAMessage()
+        WithForm(Sub(form) File.Delete(Path.Combine(Folder, "xstreamloaderrc")))
+        WithForm(Sub(form)
+                     Assert.Equal({"Some required settings could not be loaded." & vbCrLf & vbCrLf & "Please enter the path to 'Videoplayer' und 'rtmpdump.exe' in the tab settings!"}, Messages)
+                     Assert.Equal("", form.tbVideoPlayerPath.Text)
+                 End Sub, reopen:=True)
+    End Sub
+
 End Class
