@@ -397,7 +397,7 @@ Partial Public Class Form1
                     If strQuality = String.Empty Then
 
                         ' The record path is joined directly to the template, so it must end with
-                        ' a backslash. Shell does not wait for the download, and the -1 timeout
+                        ' a separator. Shell does not wait for the download, and the -1 timeout
                         ' only matters when waiting.
                         Shell(strYoutubeDL & "  --output " & strRecordPath & "%(title)s_%(id)s.%(ext)s " & recLocation & cbKanalRecord, AppWinStyle.NormalFocus, False, -1)
 

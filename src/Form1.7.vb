@@ -64,8 +64,8 @@ Partial Public Class Form1
             ' again. After a rejected path, that text is empty.
             If fbd.ShowDialog() = DialogResult.OK Then
 
-                ' Appends a trailing separator, for example "D:\Rec" becomes "D:\Rec\".
-                tbSaveRecordPath.Text = fbd.SelectedPath & "\"
+                ' Appends the platform's trailing separator, for example "D:\Rec" becomes "D:\Rec\" on Windows.
+                tbSaveRecordPath.Text = fbd.SelectedPath & Path.DirectorySeparatorChar
 
                 ' InStr returns the 1-based position of the first space, or 0 if there is none.
                 ' The rejected path is cleared only for "english" or "deutsch"; any other language

@@ -21,6 +21,18 @@ Public Class RecordTests
     End Sub
 
     <Fact>
+    Public Sub AFolderChosenOnTheSettingsTabIsWhereTheEngineRecords()
+        WithForm(Sub(form)
+                     ChosenPath = Path.Combine(Folder, "chosen")
+                     Raise(form, "btnSaveRecordPath_Click")
+                     form.cbRecordLocation.Text = "Twitch"
+                     form.cbRecordName.Text = "SomeChannel"
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Matches("^--config xstreamloaderrc https://www.twitch.tv/SomeChannel \S+ -o " & ChosenPath & "/My_Record_\d\d_\d\d_\d{4}__\d\d-\d\d-\d\d#\d\d\.avi -f$", ToolArgs("streamlink"))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub YoutubeDlDownloadsWithTheChosenOption()
         WithForm(Sub(form)
                      form.ckBoxUseYoutubeDL.Checked = True

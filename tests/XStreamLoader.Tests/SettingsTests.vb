@@ -44,7 +44,7 @@ Public Class SettingsTests
                      Assert.Contains("path=" & vbCrLf, ConfigIni())
                      ChosenPath = Path.Combine(Folder, "records")
                      Raise(form, "btnSaveRecordPath_Click")
-                     Assert.Contains("path=" & ChosenPath & "\" & vbCrLf, ConfigIni())
+                     Assert.Contains("path=" & ChosenPath & Path.DirectorySeparatorChar & vbCrLf, ConfigIni())
                  End Sub)
     End Sub
 
