@@ -4,11 +4,13 @@ Imports X_StreamLoader
 Public Class HelpTests
 
     <Fact>
-    Public Sub CheckUpdateAsksTheUpdateService()
+    Public Sub CheckUpdateFindsTheRunningVersionAfterTheSettingsWereSavedOnExit()
+        WithForm(Sub(form) Settings.Save(), "deutsch")
         WithForm(Sub(form)
                      Raise(form, "btnUpdate_Click_1")
                      Assert.Equal({"Aktuelle Version ist installiert."}, Messages)
-                 End Sub, "deutsch")
+                     Assert.Contains("version=1.7.2", File.ReadAllText(Path.Combine(Folder, "config.ini")))
+                 End Sub, reopen:=True)
     End Sub
 
     <Fact>
