@@ -110,6 +110,11 @@ Public Module Harness
         method.Invoke(form, New Object() {If(sender, form), If(e, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>The program's config.ini as it stands.</summary>
+    Public Function ConfigIni() As String
+        Return File.ReadAllText(Path.Combine(Folder, "config.ini"))
+    End Function
+
     ''' <summary>
     ''' Writes an outside program that logs its arguments to NAME.args and prints them; one that
     ''' keeps running does so until it is ended.

@@ -9,7 +9,7 @@ Public Class HelpTests
         WithForm(Sub(form)
                      Raise(form, "btnUpdate_Click_1")
                      Assert.Equal({"Aktuelle Version ist installiert."}, Messages)
-                     Assert.Contains("version=1.7.2", File.ReadAllText(Path.Combine(Folder, "config.ini")))
+                     Assert.Contains("version=1.7.2", ConfigIni())
                  End Sub, reopen:=True)
     End Sub
 

@@ -3,10 +3,6 @@ Imports X_StreamLoader
 ''' <summary>The Settings tab: each Choose button, docking, livestreamerrc and the language.</summary>
 Public Class SettingsTests
 
-    Private Shared Function ConfigIni() As String
-        Return File.ReadAllText(Path.Combine(Folder, "config.ini"))
-    End Function
-
     <Fact>
     Public Sub ChosenPathsAreWrittenAndReadBackAtTheNextStart()
         WithForm(Sub(form)
