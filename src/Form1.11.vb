@@ -25,6 +25,7 @@ Partial Public Class Form1
             reader = New StreamReader(response.GetResponseStream)
             Dim content As String
             content = reader.ReadToEnd()
+            response.Close()
 
             Dim regx As New Regex("\<div id=\""status\""\>(?<string>(.*))\<\/div\>")
             ' When the status div is missing, this yields an empty string. That matches none of
@@ -437,8 +438,9 @@ Partial Public Class Form1
             My.Settings.OnlineCheckPID = PID
             tmrOnlineCheck.Enabled = False
             tmrOnlineCheckRetry.Enabled = True
+            p.Dispose()
 
-        Catch ex As Win32Exception
+        Catch ex As Exception When TypeOf ex Is Win32Exception OrElse TypeOf ex Is InvalidOperationException
             If My.Settings.Sprache = "english" Then
                 MsgBox("The file 'livestreamer.exe' or 'streamlink.exe' could not be found!" & vbCrLf & vbCrLf & "Please check settings.", vbInformation, "Error")
             Else
@@ -548,7 +550,7 @@ Partial Public Class Form1
                 tmrOnlineCheck.Enabled = False
                 tmrOnlineCheckRetry.Enabled = False
 
-                pbOnlineCheckLoading.Visible = True
+                pbOnlineCheckLoading.Visible = False
                 btnStartOnlineCheck.Enabled = True
                 cbRecordNameOnlineCheck.Enabled = True
                 cbAufnahmePlattformOnlineCheck.Enabled = True

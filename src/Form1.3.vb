@@ -851,11 +851,10 @@ Partial Public Class Form1
         '-------------------------------------------------------------------
         'letzte werte aus favprites laden
 
-        Dim favFileS As String = ".\favorites.txt"
+        Dim favFileS As String = Application.StartupPath & ".\favorites.txt"
 
         Try
-            ' This path is relative, so it resolves against the current working directory, which
-            ' need not be the program folder. Any error is swallowed and the list stays empty.
+            ' Any error is swallowed and the list stays empty.
             cbStreamName.Items.Clear()
             cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(favFileS))
         Catch ex As Exception

@@ -397,13 +397,14 @@ Partial Public Class Form1
                     If strQuality = String.Empty Then
 
                         ' The record path is joined directly to the template, so it must end with
-                        ' a separator. Shell does not wait for the download, and the -1 timeout
-                        ' only matters when waiting.
-                        Shell(strYoutubeDL & "  --output " & strRecordPath & "%(title)s_%(id)s.%(ext)s " & recLocation & cbKanalRecord, AppWinStyle.NormalFocus, False, -1)
+                        ' a separator. The program and the template are quoted, so a space in
+                        ' either stays inside its argument. Shell does not wait for the download,
+                        ' and the -1 timeout only matters when waiting.
+                        Shell(QuoteArgument(strYoutubeDL) & "  --output " & QuoteArgument(strRecordPath & "%(title)s_%(id)s.%(ext)s") & " " & recLocation & cbKanalRecord, AppWinStyle.NormalFocus, False, -1)
 
                     Else
 
-                        Shell(strYoutubeDL & " " & strQuality & " --output " & strRecordPath & "%(title)s_%(id)s.%(ext)s " & recLocation & cbKanalRecord, AppWinStyle.NormalFocus, False, -1)
+                        Shell(QuoteArgument(strYoutubeDL) & " " & strQuality & " --output " & QuoteArgument(strRecordPath & "%(title)s_%(id)s.%(ext)s") & " " & recLocation & cbKanalRecord, AppWinStyle.NormalFocus, False, -1)
 
                     End If
 
@@ -452,7 +453,7 @@ Partial Public Class Form1
                     ' strQuality holds extra options from settings and is placed directly before
                     ' the URL with no separator of its own. When it is not empty, it needs its own
                     ' trailing space.
-                    Process1.StartInfo.Arguments = " --config xstreamloaderrc " & strQuality & recLocation & cbKanalRecord & " " & qualityRecord & " -o " & strRecordPath & tbOwnRecordName & "_" & cbQualityDate & "#" & int & FileFormat & " -f"
+                    Process1.StartInfo.Arguments = " --config xstreamloaderrc " & strQuality & recLocation & cbKanalRecord & " " & qualityRecord & " -o " & QuoteArgument(strRecordPath & tbOwnRecordName & "_" & cbQualityDate & "#" & int & FileFormat) & " -f"
                     Process1.StartInfo.WorkingDirectory = ""
                     Process1.Start()
                     ProcessID = Process1.Id
@@ -460,8 +461,9 @@ Partial Public Class Form1
                     ' Starting another recording overwrites it, so only the newest one can be
                     ' stopped.
                     My.Settings.ManualRecordPID = ProcessID
+                    Process1.Dispose()
 
-                Catch ex As System.ComponentModel.Win32Exception
+                Catch ex As Exception When TypeOf ex Is System.ComponentModel.Win32Exception OrElse TypeOf ex Is InvalidOperationException
 
                     If My.Settings.Sprache = "english" Then
                         MsgBox("The file 'livestreamer.exe' or 'streamlink.exe' could not be found!" & vbNewLine & vbNewLine &
@@ -485,8 +487,8 @@ Partial Public Class Form1
 
         If ckBoxUrlFile.Checked = True Then
 
-            ' The list file is checked for in the application folder. youtube-dl receives only the
-            ' bare name "dl-urls.txt".
+            ' The list file is checked for in the application folder, and youtube-dl receives it
+            ' from there.
             If IO.File.Exists(Application.StartupPath & "\dl-urls.txt") = True Then
 
                 Dim strYoutubeDL As String
@@ -507,11 +509,11 @@ Partial Public Class Form1
 
                         ' All links come from the list file, so no platform or channel text is
                         ' added here.
-                        Shell(strYoutubeDL & " -a dl-urls.txt " & " --output " & strRecordPath & "%(title)s_%(id)s.%(ext)s ", AppWinStyle.NormalFocus, False, -1)
+                        Shell(QuoteArgument(strYoutubeDL) & " -a " & QuoteArgument(IO.Path.Combine(Application.StartupPath, "dl-urls.txt")) & " " & " --output " & QuoteArgument(strRecordPath & "%(title)s_%(id)s.%(ext)s") & " ", AppWinStyle.NormalFocus, False, -1)
 
                     Else
 
-                        Shell(strYoutubeDL & " -a dl-urls.txt " & strQuality & " --output " & strRecordPath & "%(title)s_%(id)s.%(ext)s ", AppWinStyle.NormalFocus, False, -1)
+                        Shell(QuoteArgument(strYoutubeDL) & " -a " & QuoteArgument(IO.Path.Combine(Application.StartupPath, "dl-urls.txt")) & " " & strQuality & " --output " & QuoteArgument(strRecordPath & "%(title)s_%(id)s.%(ext)s") & " ", AppWinStyle.NormalFocus, False, -1)
 
                     End If
 

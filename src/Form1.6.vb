@@ -38,9 +38,8 @@ Dim text As String = tbUserFavorites.Text
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
     
-    ' Reads use a path relative to the current directory, not StartupPath. They only see the file
-    ' just written while the working directory is the startup folder.
-    Dim text_favorits As String = ".\favorites.txt"
+    ' Reads use the file just written in the program folder.
+    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
     
     ' Each picker has its own Try so that a failed read leaves only that picker empty. Clear has
     ' already run before the read, and the other pickers are still tried.
@@ -98,7 +97,7 @@ Private Sub tbUserFavorites_KeyDown(ByVal sender As System.Object, ByVal e As Sy
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
 
-    Dim text_favorits As String = ".\favorites.txt"
+    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
     
     Try
         cbStreamName.Items.Clear()
@@ -159,7 +158,7 @@ Dim text As String = cbStreamName.Text
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
     
-    Dim text_favorits As String = ".\favorites.txt"
+    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
     
     Try
         cbStreamName.Items.Clear()
@@ -220,7 +219,7 @@ Dim text As String = cbRecordName.Text
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
     
-    Dim text_favorits As String = ".\favorites.txt"
+    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
     
     Try
         cbStreamName.Items.Clear()
@@ -279,7 +278,7 @@ Private Sub btnDeleteFavorits_Click(ByVal sender As System.Object, ByVal e As Sy
                 My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
             Next
             
-            Dim text_favorits As String = ".\favorites.txt"
+            Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
             
             Try
                 cbStreamName.Items.Clear()
@@ -327,7 +326,7 @@ Private Sub btnDeleteFavorits_Click(ByVal sender As System.Object, ByVal e As Sy
                 My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
             Next
             
-            Dim text_favorits As String = ".\favorites.txt"
+            Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
             
             Try
                 cbStreamName.Items.Clear()

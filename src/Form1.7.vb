@@ -169,32 +169,31 @@ Partial Public Class Form1
                 Dim request = DirectCast(WebRequest.Create(url), HttpWebRequest)
                 Dim response = DirectCast(request.GetResponse(), HttpWebResponse)
                 Dim reader As New System.IO.StreamReader(response.GetResponseStream())
-                Dim Content As String = reader.ReadToEnd()
+                Dim Content As String = reader.ReadToEnd().Trim()
 
-                ' The versions are compared as strings, character by character, so "1.10" sorts
-                ' before "1.9". The server text is used exactly as read, including any trailing
-                ' line break, which then never equals thisVersion.
-                If Content = thisVersion Then
+                ' The versions are compared part by part as numbers, so "1.10" comes after "1.9".
+                ' The server text is used without surrounding white space or line breaks.
+                If New Version(Content) = New Version(thisVersion) Then
                     MsgBox("Current version is installed.", MsgBoxStyle.Information, "No Update available")
                 End If
 
-                If Content < thisVersion Then
+                If New Version(Content) < New Version(thisVersion) Then
                     MsgBox("Current version is installed.", MsgBoxStyle.Information, "No Update available")
                 End If
 
-                If Content > thisVersion Then
+                If New Version(Content) > New Version(thisVersion) Then
                     If MsgBox("A new version is available!" & vbCrLf & vbCrLf & "Version: " & Content & vbCrLf & vbCrLf & " Download Update?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         Try
 
                             Dim executeFile As String
-                            ' CurrentDirectory can differ from the executable's folder when the
-                            ' program is started from elsewhere.
-                            executeFile = Environment.CurrentDirectory & ".\Updater.exe"
+                            ' The updater sits in the program folder, wherever the program was
+                            ' started from.
+                            executeFile = Application.StartupPath & ".\Updater.exe"
                             Diagnostics.Process.Start(executeFile)
                             Me.Close()
 
                         Catch ex As Exception
-
+                            MsgBox("The file 'Updater.exe' could not be started!" & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
                         End Try
 
 
@@ -216,25 +215,27 @@ Partial Public Class Form1
                 Dim request = DirectCast(WebRequest.Create(url), HttpWebRequest)
                 Dim response = DirectCast(request.GetResponse(), HttpWebResponse)
                 Dim reader As New System.IO.StreamReader(response.GetResponseStream())
-                Dim Content As String = reader.ReadToEnd()
+                Dim Content As String = reader.ReadToEnd().Trim()
 
-                If Content = thisVersion Then
+                If New Version(Content) = New Version(thisVersion) Then
                     MsgBox("Aktuelle Version ist installiert.", MsgBoxStyle.Information, "Kein Update vorhanden")
                 End If
 
-                If Content < thisVersion Then
+                If New Version(Content) < New Version(thisVersion) Then
                     MsgBox("Aktuelle Version ist installiert.", MsgBoxStyle.Information, "Kein Update vorhanden")
                 End If
 
-                If Content > thisVersion Then
+                If New Version(Content) > New Version(thisVersion) Then
                     If MsgBox("Eine neue Version ist verfügbar!" & vbCrLf & vbCrLf & "Version: " & Content & vbCrLf & vbCrLf & " Update runterladen?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                        Dim executeFile As String
-                        executeFile = Environment.CurrentDirectory & ".\Updater.exe"
-                        ' Unlike the English branch, a failure to start the updater here falls
-                        ' through to the outer catch. That reports it as a failed connection.
-                        Diagnostics.Process.Start(executeFile)
-                        Me.Close()
+                        Try
+                            Dim executeFile As String
+                            executeFile = Application.StartupPath & ".\Updater.exe"
+                            Diagnostics.Process.Start(executeFile)
+                            Me.Close()
+                        Catch ex As Exception
+                            MsgBox("Die Datei 'Updater.exe' konnte nicht gestartet werden!" & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Fehler")
+                        End Try
 
                     End If
                 End If
@@ -276,8 +277,10 @@ Partial Public Class Form1
         Dim SelektedPlattform As String
         Dim SelektedUrl As String
         Dim SelektedString As String
-        ' FocusedItem is Nothing if no item has focus, which throws here. Indexes 0 to 3 follow
-        ' the add order: title, platform, URL, search text.
+        ' FocusedItem is Nothing if no item has focus, for example after it was deleted; then
+        ' nothing is filled in. Indexes 0 to 3 follow the add order: title, platform, URL, search
+        ' text.
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         SelektedTitel = ListView1.FocusedItem.SubItems(0).Text
         SelektedPlattform = ListView1.FocusedItem.SubItems(1).Text
         SelektedUrl = ListView1.FocusedItem.SubItems(2).Text
@@ -497,6 +500,7 @@ Partial Public Class Form1
             Dim response = DirectCast(request.GetResponse(), HttpWebResponse)
             Dim reader As New System.IO.StreamReader(response.GetResponseStream())
             Dim Content As String = reader.ReadToEnd()
+            response.Close()
 
             ' Each pattern is greedy, and "." stops at a line break, so a match runs to the last
             ' "</div>" on the same line. When a pattern does not match, the group yields "", so

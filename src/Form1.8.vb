@@ -29,6 +29,7 @@ Partial Public Class Form1
             Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
             Dim returnData As String = str.ReadToEnd
+            getresponse.Close()
 
             ' "." does not match a newline here, so a div and its closing tag must sit on one
             ' line. The capture is greedy, so with two divs on one line it runs to the last
@@ -116,6 +117,7 @@ Partial Public Class Form1
             Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
             Dim returnData As String = str.ReadToEnd
+            getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
             Dim NameTitle As String = titleRegex.Match(returnData).Groups("string").ToString()
@@ -201,6 +203,7 @@ Partial Public Class Form1
             Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
             Dim returnData As String = str.ReadToEnd
+            getresponse.Close()
 
             ' The video variant reads no status, so its title label has no parenthesised part and
             ' nothing here stops a timer.
@@ -275,6 +278,7 @@ Partial Public Class Form1
             Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
             Dim returnData As String = str.ReadToEnd
+            getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
             Dim NameTitle As String = titleRegex.Match(returnData).Groups("string").ToString()
@@ -356,6 +360,7 @@ Partial Public Class Form1
             Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
             Dim returnData As String = str.ReadToEnd
+            getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
             Dim NameTitle As String = titleRegex.Match(returnData).Groups("string").ToString()
@@ -435,6 +440,7 @@ Partial Public Class Form1
             Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
             Dim returnData As String = str.ReadToEnd
+            getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
             Dim NameTitle As String = titleRegex.Match(returnData).Groups("string").ToString()

@@ -32,8 +32,8 @@ Partial Public Class Form1
 
 
         ' These are string comparisons, not numeric ones: "31" passes, but "5" sorts after "32"
-        ' and disables the save button. So day, month, hour and minute must be typed with two
-        ' digits, which the start check in the tick also needs.
+        ' and disables the save button. A single digit that passes is saved with a leading zero,
+        ' which the start check in the tick needs.
         If (tbRecordTag.Text) >= "32" Or (tbRecordTag.Text) = String.Empty Or (tbRecordTagEnde.Text) >= "32" Or (tbRecordTagEnde.Text) = String.Empty Or
             (tbRecordMonat.Text) >= "13" Or (tbRecordMonat.Text) = String.Empty Or (tbRecordMonatEnde.Text) >= "13" Or (tbRecordMonatEnde.Text) = String.Empty Or
             (tbRecordJahr.Text) = String.Empty Or (tbRecordStunde.Text) >= "24" Or (tbRecordStunde.Text) = String.Empty Or (tbRecordStundeEnde.Text) >= "24" Or (tbRecordStundeEnde.Text) = String.Empty Or (tbRecordMinute.Text) >= "60" Or (tbRecordMinute.Text) = String.Empty Or
@@ -64,15 +64,17 @@ Partial Public Class Form1
 
         End If
 
-        ' The start fires only when every stored part equals the current time formatted with two
-        ' digits, down to the second. A saved value such as "5" instead of "05" never matches.
-        ' Because AufnahmeSekunde is "00", every tick that lands in second 00 of that minute
-        ' starts a recorder, and a minute with no tick in that second never starts one.
-        If My.Settings.AufnahmeTag = Format(Now(), "dd") And My.Settings.AufnahmeMonat = Format(Now(), "MM") And My.Settings.AufnahmeJahr = Format(Now(), "yyyy") And My.Settings.AufnahmeStunde = Format(Now(), "HH") And My.Settings.AufnahmeMinute = Format(Now(), "mm") And My.Settings.AufnahmeSekunde = Format(Now(), "ss") Then
+        ' The start fires when every stored part down to the minute equals the current time
+        ' formatted with two digits, at the first tick from the stored second on. The second is
+        ' then cleared, so further ticks in that minute start no other recorder; the stop works
+        ' the same way.
+        If My.Settings.AufnahmeTag = Format(Now(), "dd") And My.Settings.AufnahmeMonat = Format(Now(), "MM") And My.Settings.AufnahmeJahr = Format(Now(), "yyyy") And My.Settings.AufnahmeStunde = Format(Now(), "HH") And My.Settings.AufnahmeMinute = Format(Now(), "mm") And My.Settings.AufnahmeSekunde <> "" And My.Settings.AufnahmeSekunde <= Format(Now(), "ss") Then
+           My.Settings.AufnahmeSekunde = ""
            StartAufnahmeStreamlink()
            
         End If
-        If My.Settings.AufnahmeTagEnde = Format(Now(), "dd") And My.Settings.AufnahmeMonatEnde = Format(Now(), "MM") And My.Settings.AufnahmeJahrEnde = Format(Now(), "yyyy") And My.Settings.AufnahmeStundeEnde = Format(Now(), "HH") And My.Settings.AufnahmeMinuteEnde = Format(Now(), "mm") And My.Settings.AufnahmeSekundeEnde = Format(Now(), "ss") Then
+        If My.Settings.AufnahmeTagEnde = Format(Now(), "dd") And My.Settings.AufnahmeMonatEnde = Format(Now(), "MM") And My.Settings.AufnahmeJahrEnde = Format(Now(), "yyyy") And My.Settings.AufnahmeStundeEnde = Format(Now(), "HH") And My.Settings.AufnahmeMinuteEnde = Format(Now(), "mm") And My.Settings.AufnahmeSekundeEnde <> "" And My.Settings.AufnahmeSekundeEnde <= Format(Now(), "ss") Then
+            My.Settings.AufnahmeSekundeEnde = ""
             StopAufnahmeStreamlink()
         End If
 
@@ -86,11 +88,11 @@ Partial Public Class Form1
     Private Sub btnAufnahmeSpeichern_Click(sender As System.Object, e As System.EventArgs) Handles btnAufnahmeSpeichern.Click
 
         ' START TIME
-        My.Settings.AufnahmeTag = tbRecordTag.Text
-        My.Settings.AufnahmeMonat = tbRecordMonat.Text
+        My.Settings.AufnahmeTag = tbRecordTag.Text.PadLeft(2, "0"c)
+        My.Settings.AufnahmeMonat = tbRecordMonat.Text.PadLeft(2, "0"c)
         My.Settings.AufnahmeJahr = tbRecordJahr.Text
-        My.Settings.AufnahmeStunde = tbRecordStunde.Text
-        My.Settings.AufnahmeMinute = tbRecordMinute.Text
+        My.Settings.AufnahmeStunde = tbRecordStunde.Text.PadLeft(2, "0"c)
+        My.Settings.AufnahmeMinute = tbRecordMinute.Text.PadLeft(2, "0"c)
         ' Seconds are fixed because the form takes no seconds, yet the tick compares them too.
         My.Settings.AufnahmeSekunde = "00"
 
@@ -106,9 +108,7 @@ Partial Public Class Form1
         'replace all not good character for filename
         Dim strRecordFileName As String = tbOwnRecordFileName.Text
 
-        ' Spaces are replaced too, because the name goes unquoted into the recorder's command
-        ' line, where a space would split the -o argument. The other characters are not allowed in
-        ' Windows file names.
+        ' Spaces are replaced too. The other characters are not allowed in Windows file names.
         strRecordFileName = strRecordFileName.Replace(" ", "_")
         strRecordFileName = strRecordFileName.Replace("/", "_")
         strRecordFileName = strRecordFileName.Replace("\", "_")
@@ -144,11 +144,11 @@ Partial Public Class Form1
         End If
 
         ' END TIME
-        My.Settings.AufnahmeTagEnde = tbRecordTagEnde.Text
-        My.Settings.AufnahmeMonatEnde = tbRecordMonatEnde.Text
+        My.Settings.AufnahmeTagEnde = tbRecordTagEnde.Text.PadLeft(2, "0"c)
+        My.Settings.AufnahmeMonatEnde = tbRecordMonatEnde.Text.PadLeft(2, "0"c)
         My.Settings.AufnahmeJahrEnde = tbRecordJahrEnde.Text
-        My.Settings.AufnahmeStundeEnde = tbRecordStundeEnde.Text
-        My.Settings.AufnahmeMinuteEnde = tbRecordMinuteEnde.Text
+        My.Settings.AufnahmeStundeEnde = tbRecordStundeEnde.Text.PadLeft(2, "0"c)
+        My.Settings.AufnahmeMinuteEnde = tbRecordMinuteEnde.Text.PadLeft(2, "0"c)
         ' "01" puts the stop one second after a start in the same minute, so a start and end in
         ' the same minute still run in that order.
         My.Settings.AufnahmeSekundeEnde = "01"
@@ -196,11 +196,11 @@ Partial Public Class Form1
     '#########################################################################################
     Private Sub tbRecordTag_KeyDown(ByVal sender As Object, ByVal e As _
       System.Windows.Forms.KeyEventArgs) Handles tbRecordTag.KeyDown
-        ' Only the top-row digits, Backspace, Space and the numpad decimal key pass; numpad digits
-        ' are suppressed. The handlers below follow the same rule.
+        ' Only the digits of the top row and the numpad, Backspace and the numpad decimal key
+        ' pass. The handlers below follow the same rule.
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -212,7 +212,7 @@ Partial Public Class Form1
   System.Windows.Forms.KeyEventArgs) Handles tbRecordMonat.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -224,7 +224,7 @@ Partial Public Class Form1
     System.Windows.Forms.KeyEventArgs) Handles tbRecordJahr.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -237,7 +237,7 @@ Partial Public Class Form1
       System.Windows.Forms.KeyEventArgs) Handles tbRecordStunde.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -249,7 +249,7 @@ Partial Public Class Form1
   System.Windows.Forms.KeyEventArgs) Handles tbRecordMinute.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -263,7 +263,7 @@ Partial Public Class Form1
       System.Windows.Forms.KeyEventArgs) Handles tbRecordTagEnde.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -275,7 +275,7 @@ Partial Public Class Form1
   System.Windows.Forms.KeyEventArgs) Handles tbRecordMonatEnde.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -287,7 +287,7 @@ Partial Public Class Form1
  System.Windows.Forms.KeyEventArgs) Handles tbRecordJahrEnde.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -299,7 +299,7 @@ Partial Public Class Form1
   System.Windows.Forms.KeyEventArgs) Handles tbRecordStundeEnde.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -311,7 +311,7 @@ Partial Public Class Form1
     System.Windows.Forms.KeyEventArgs) Handles tbRecordMinuteEnde.KeyDown
         Select Case e.KeyCode
 
-            Case Keys.D0 To Keys.D9, Keys.Back, Keys.Space, _
+            Case Keys.D0 To Keys.D9, Keys.Back, Keys.NumPad0 To Keys.NumPad9, _
                  Keys.Decimal ' enable this keys
 
             Case Else
@@ -457,11 +457,11 @@ Partial Public Class Form1
         Dim procRec As New Process
 
         procRec.StartInfo.FileName = Livestreamer
-        ' The arguments are joined without quotes or separators. otherrc must be empty or end in a
-        ' space, savepath must end in a path separator, and no part may contain a space. Example:
+        ' The arguments are joined without separators. otherrc must be empty or end in a space,
+        ' savepath must end in a path separator, and only the output file is quoted. Example:
         ' " --config xstreamloaderrc <platform prefix>name best -o
-        ' <savepath>My_Record_<stamp>#42.avi -f".
-        procRec.StartInfo.Arguments = " --config xstreamloaderrc " & otherrc & plattform & userid & " " & qualität & " -o " & savepath & OwnRecordFileName & "_" & datestampday & "#" & getrecordnumber & FileFormat & " -f"
+        ' "<savepath>My_Record_<stamp>#42.avi" -f".
+        procRec.StartInfo.Arguments = " --config xstreamloaderrc " & otherrc & plattform & userid & " " & qualität & " -o " & QuoteArgument(savepath & OwnRecordFileName & "_" & datestampday & "#" & getrecordnumber & FileFormat) & " -f"
         procRec.StartInfo.WorkingDirectory = ""
 
         Dim siteLivestreamerPID As Integer
@@ -472,12 +472,14 @@ Partial Public Class Form1
             ' The PID is kept in settings so the stop at the end time can find the process. Only
             ' the most recent start is tracked, so a second start replaces the first PID.
             My.Settings.ScheduleRecordPID = siteLivestreamerPID
+            procRec.Dispose()
 
-        Catch ex As System.ComponentModel.Win32Exception
+        Catch ex As Exception When TypeOf ex Is System.ComponentModel.Win32Exception OrElse TypeOf ex Is InvalidOperationException
 
             If My.Settings.Sprache = "english" Then
-                ' Win32Exception covers an executable that cannot be started. The message names
-                ' streamlink.exe whatever path is configured.
+                ' Win32Exception covers an executable that cannot be started, and
+                ' InvalidOperationException an empty path. The message names streamlink.exe whatever
+                ' path is configured.
                 MsgBox("The file 'streamlink.exe' could not be found!" & vbCrLf & vbCrLf & _
                        "Please check settings.", MsgBoxStyle.Information, "Error")
             Else

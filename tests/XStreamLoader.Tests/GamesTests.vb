@@ -36,6 +36,9 @@ Public Class GamesTests
                  End Sub, reopen:=True)
         WithForm(Sub(form)
                      Assert.Equal(1, form.ListView1.Items.Count)
+                     ' No item has the focus yet, so Edit fills in nothing.
+                     Raise(form, "btnSpielFavoritenEdit_Click")
+                     Assert.Equal("", form.tbSpielFavoritenTitel.Text)
                  End Sub, reopen:=True)
     End Sub
 

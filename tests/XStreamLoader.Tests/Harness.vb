@@ -116,16 +116,16 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Writes an outside program that logs its arguments to NAME.args and prints them; one that
-    ''' keeps running does so until it is ended.
+    ''' Writes an outside program that logs its arguments to NAME.args (on one line, or a line
+    ''' each) and prints them; one that keeps running does so until it is ended.
     ''' </summary>
-    Public Function Tool(name As String, Optional keepsRunning As Boolean = False) As String
+    Public Function Tool(name As String, Optional keepsRunning As Boolean = False, Optional lineEach As Boolean = False) As String
         Dim toolPath As String = Path.Combine(Folder, "tools", name)
         Directory.CreateDirectory(Path.GetDirectoryName(toolPath))
         File.Delete(toolPath & ".args")
-        File.WriteAllText(toolPath, "#!/bin/sh" & vbLf & "printf '%s\n' ""$*"" >> ""$0.args""" & vbLf & "echo ""$*""" & vbLf &
+        File.WriteAllText(toolPath, "#!/bin/sh" & vbLf & "printf '%s\n' ""$" & If(lineEach, "@", "*") & """ >> ""$0.args""" & vbLf & "echo ""$*""" & vbLf &
                           If(keepsRunning, "exec sleep 60" & vbLf, ""))
-        Process.Start("chmod", "+x " & toolPath).WaitForExit()
+        Process.Start("chmod", "+x """ & toolPath & """").WaitForExit()
         Return toolPath
     End Function
 

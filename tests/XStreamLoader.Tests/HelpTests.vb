@@ -14,6 +14,22 @@ Public Class HelpTests
     End Sub
 
     <Fact>
+    Public Sub VersionsAreComparedPartByPartAndAnUpdaterThatFailsToStartIsReported()
+        WithForm(Sub(form)
+                     Settings.thisVersion = "1.7.10"
+                     Raise(form, "btnUpdate_Click_1")
+                     Assert.Equal({"Current version is installed."}, Messages)
+
+                     Messages.Clear()
+                     Settings.thisVersion = "1.7.1"
+                     Raise(form, "btnUpdate_Click_1")
+                     Assert.Equal(2, Messages.Count)
+                     Assert.StartsWith("A new version is available!", Messages(0))
+                     Assert.StartsWith("The file 'Updater.exe' could not be started!", Messages(1))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DroppedTextFillsItsBoxAndOtherDataIsRefused()
         WithForm(Sub(form)
                      Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "SomeChannel"), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)

@@ -33,6 +33,37 @@ Public Class RecordTests
     End Sub
 
     <Fact>
+    Public Sub PathsWithASpaceReachYoutubeDlAndTheEngineAsWholeArguments()
+        WithForm(Sub(form)
+                     Dim youtubeDL As String = Tool("my tools/youtube-dl", lineEach:=True)
+                     Tool("streamlink", lineEach:=True)
+                     File.WriteAllText(Path.Combine(Folder, "config.ini"), ConfigIni().Replace(Tool("youtube-dl"), youtubeDL).Replace("/records/", "/my records/"))
+                     form.ckBoxUseYoutubeDL.Checked = True
+                     form.cbRecordLocation.Text = "Youtube"
+                     form.cbRecordName.Text = "abc123"
+                     form.cbYoutubeDLQualityRecord.Text = ""
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Equal({"--output", Folder & "/my records/%(title)s_%(id)s.%(ext)s", "https://www.youtube.com/watch?v=abc123"}, ToolArgs("my tools/youtube-dl").Split(ControlChars.Lf))
+
+                     form.ckBoxUseYoutubeDL.Checked = False
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Matches("\n-o\n" & Folder & "/my records/My_Record_[^\n]+\.avi\n-f$", ToolArgs("streamlink"))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyEnginePathIsNamedInAMessage()
+        WithForm(Sub(form)
+                     File.WriteAllText(Path.Combine(Folder, "config.ini"), ConfigIni().Replace(Tool("streamlink"), ""))
+                     form.tbLivestreamerPath.Text = ""
+                     form.cbRecordLocation.Text = "Twitch"
+                     form.cbRecordName.Text = "SomeChannel"
+                     Raise(form, "btnStartRecord_Click")
+                     Assert.Equal({"The file 'livestreamer.exe' or 'streamlink.exe' could not be found!" & vbCrLf & vbCrLf & "Please check settings."}, Messages)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub YoutubeDlDownloadsWithTheChosenOption()
         WithForm(Sub(form)
                      form.ckBoxUseYoutubeDL.Checked = True
@@ -55,7 +86,7 @@ Public Class RecordTests
                      Raise(form, "LinkLabel7_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
                      Assert.True(File.Exists(Path.Combine(Folder, "dl-urls.txt")))
                      Raise(form, "btnStartRecord_Click")
-                     Assert.Equal("-a dl-urls.txt --output " & Folder & "/records/%(title)s_%(id)s.%(ext)s", ToolArgs("youtube-dl"))
+                     Assert.Equal("-a " & Path.Combine(Folder, "dl-urls.txt") & " --output " & Folder & "/records/%(title)s_%(id)s.%(ext)s", ToolArgs("youtube-dl"))
                  End Sub)
     End Sub
 

@@ -4,12 +4,14 @@ Imports X_StreamLoader
 Public Class ScheduleTests
 
     <Fact>
-    Public Sub TheTimerStartsThePlannedRecordingAndStopsItAtTheEnd()
+    Public Sub TheTimerStartsThePlannedRecordingOnceAndStopsItAtTheEnd()
         WithForm(Sub(form)
-                     Tool("streamlink", keepsRunning:=True)
-                     ' Away from the minute's start, which Save's second 00 would match.
+                     Tool("streamlink", keepsRunning:=True, lineEach:=True)
+                     File.WriteAllText(Path.Combine(Folder, "config.ini"), ConfigIni().Replace("/records/", "/my records/"))
+                     ' A plan for this minute, whose second 00, where Save puts the start, has passed.
                      WaitFor(Function() Date.Now.Second >= 2 AndAlso Date.Now.Second <= 54)
-                     Dim start As Date = Date.Now.AddSeconds(2)
+                     Dim start As Date = Date.Now
+                     Dim planEnd As Date = start.AddMinutes(1)
                      form.tbRecordTag.Text = start.ToString("dd")
                      form.tbRecordMonat.Text = start.ToString("MM")
                      form.tbRecordJahr.Text = start.ToString("yyyy")
@@ -19,20 +21,24 @@ Public Class ScheduleTests
                      Raise(form, "tbRecordMonat_Leave")
                      Raise(form, "tbRecordJahr_Leave")
                      Assert.Equal(start.ToString("dd"), form.tbRecordTagEnde.Text)
-                     form.tbRecordStundeEnde.Text = start.ToString("HH")
-                     form.tbRecordMinuteEnde.Text = start.ToString("mm")
+                     form.tbRecordTagEnde.Text = planEnd.ToString("dd")
+                     form.tbRecordMonatEnde.Text = planEnd.ToString("MM")
+                     form.tbRecordJahrEnde.Text = planEnd.ToString("yyyy")
+                     form.tbRecordStundeEnde.Text = planEnd.ToString("HH")
+                     form.tbRecordMinuteEnde.Text = planEnd.ToString("mm")
                      form.cbAufnahmeID.Text = "SomeChannel"
                      form.cbAufnahmePlattform.Text = "Twitch"
                      form.cbQualityAufnahme.Text = "very high"
                      Raise(form, "btnAufnahmeSpeichern_Click")
                      Assert.True(WaitFor(Function() form.tbAufnahmeID.Text = "SomeChannel"))
                      Assert.Equal("Twitch", form.tbAufnahmePlattform.Text)
-                     Assert.Equal(start.ToString("dd.MM.yyyy HH:mm") & " - " & start.ToString("dd.MM.yyyy HH:mm"), form.tbAufnahmeDatum.Text)
+                     Assert.Equal(start.ToString("dd.MM.yyyy HH:mm") & " - " & planEnd.ToString("dd.MM.yyyy HH:mm"), form.tbAufnahmeDatum.Text)
 
-                     ' The plan's start second, which Save sets to 00, is moved to just ahead.
-                     Settings.AufnahmeSekunde = start.ToString("ss")
-                     Assert.Matches("^--config xstreamloaderrc https://www.twitch.tv/SomeChannel best -o " & Folder & "/records/My_Record_\d\d?_\d\d?_\d{4}__\d\d-\d\d-\d\d#\d\d\.avi -f$", ToolArgs("streamlink"))
+                     Assert.Matches("^--config\nxstreamloaderrc\nhttps://www.twitch.tv/SomeChannel\nbest\n-o\n" & Folder & "/my records/My_Record_\d\d?_\d\d?_\d{4}__\d\d-\d\d-\d\d#\d\d\.avi\n-f$", ToolArgs("streamlink"))
                      Dim recorder As Process = Process.GetProcessById(Settings.ScheduleRecordPID)
+                     ' Another tick in the start minute starts no other recorder.
+                     Raise(form, "tmrAufnahme_Tick_1")
+                     Assert.Equal(recorder.Id, Settings.ScheduleRecordPID)
 
                      Dim [end] As Date = Date.Now.AddSeconds(2)
                      Settings.AufnahmeMinuteEnde = [end].ToString("mm")
@@ -47,7 +53,7 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
-    Public Sub TheDateBoxesTakeDigitsOnly()
+    Public Sub TheDateBoxesTakeDigitsOnlyAndASingleDigitIsSavedWithALeadingZero()
         WithForm(Sub(form)
                      Dim letter As New KeyEventArgs(Keys.A)
                      Raise(form, "tbRecordMinuteEnde_KeyDown", letter)
@@ -55,6 +61,14 @@ Public Class ScheduleTests
                      Dim digit As New KeyEventArgs(Keys.D7)
                      Raise(form, "tbRecordMinuteEnde_KeyDown", digit)
                      Assert.False(digit.SuppressKeyPress)
+
+                     ' A single digit is saved as the two that the timer compares.
+                     form.tbRecordTag.Text = "5"
+                     form.tbRecordStunde.Text = "1"
+                     form.tbRecordMinute.Text = "7"
+                     Raise(form, "btnAufnahmeSpeichern_Click")
+                     Assert.Equal({"05", "01", "07"}, {Settings.AufnahmeTag, Settings.AufnahmeStunde, Settings.AufnahmeMinute})
+                     Raise(form, "btnAufnahmeLöschen_Click")
                  End Sub)
     End Sub
 
