@@ -509,7 +509,7 @@ Partial Public Class Form1
 
                         ' All links come from the list file, so no platform or channel text is
                         ' added here.
-                        Shell(QuoteArgument(strYoutubeDL) & " -a " & QuoteArgument(IO.Path.Combine(Application.StartupPath, "dl-urls.txt")) & " " & " --output " & QuoteArgument(strRecordPath & "%(title)s_%(id)s.%(ext)s") & " ", AppWinStyle.NormalFocus, False, -1)
+                        Shell(QuoteArgument(strYoutubeDL) & " -a " & QuoteArgument(IO.Path.Combine(Application.StartupPath, "dl-urls.txt")) & "  --output " & QuoteArgument(strRecordPath & "%(title)s_%(id)s.%(ext)s") & " ", AppWinStyle.NormalFocus, False, -1)
 
                     Else
 
