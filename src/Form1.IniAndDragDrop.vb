@@ -41,7 +41,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Show comes before Focus because a hidden control cannot take focus.
     ''' </summary>
-    Private Sub focusi()
+    Private Sub FocusStreamName()
         Me.Show()
         cbStreamName.Focus()
     End Sub
@@ -91,10 +91,7 @@ Partial Public Class Form1
         tbUserFavorites.Text = e.Data.GetData(DataFormats.Text).ToString()
     End Sub
 
-    ''' <summary>
-    ''' Handles tbSpielFavoritenString despite the handler's name.
-    ''' </summary>
-    Private Sub tbSpielFavoritenName_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tbSpielFavoritenString.DragEnter
+    Private Sub tbSpielFavoritenString_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tbSpielFavoritenString.DragEnter
         e.Effect = DragDropEffects.Copy
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             e.Effect = DragDropEffects.Copy
@@ -103,7 +100,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub tbSpielFavoritenName_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tbSpielFavoritenString.DragDrop
+    Private Sub tbSpielFavoritenString_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tbSpielFavoritenString.DragDrop
         tbSpielFavoritenString.Text = e.Data.GetData(DataFormats.Text).ToString()
     End Sub
 

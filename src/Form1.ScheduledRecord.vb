@@ -26,7 +26,7 @@ Partial Public Class Form1
     '#########################################################################################
     ' TIMER TICK
     '#########################################################################################
-    Private Sub tmrAufnahme_Tick_1(sender As System.Object, e As System.EventArgs) Handles tmrAufnahme.Tick
+    Private Sub tmrAufnahme_Tick(sender As System.Object, e As System.EventArgs) Handles tmrAufnahme.Tick
 
         Me.lblDatumZeit.Text = Format(Now(), "dd.MM.yyyy HH:mm:ss")
 

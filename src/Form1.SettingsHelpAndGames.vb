@@ -159,7 +159,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub btnUpdate_Click_1(sender As Object, e As EventArgs) Handles btnUpdate.Click
+    Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
 
         If My.Settings.Sprache = "english" Then
             Try

@@ -149,7 +149,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub btnSend_Click(sender As Object, e As EventArgs) Handles btnStartStream.Click
+    Private Sub btnStartStream_Click(sender As Object, e As EventArgs) Handles btnStartStream.Click
 
         RecordProcess.StandardInput.WriteLine(cbStreamName.Text)
 

@@ -7,7 +7,7 @@ Public Class HelpTests
     Public Sub CheckUpdateFindsTheRunningVersionAfterTheSettingsWereSavedOnExit()
         WithForm(Sub(form) Settings.Save(), "deutsch")
         WithForm(Sub(form)
-                     Raise(form, "btnUpdate_Click_1")
+                     Raise(form, "btnUpdate_Click")
                      Assert.Equal({"Aktuelle Version ist installiert."}, Messages)
                      Assert.Contains("version=1.7.2", ConfigIni())
                  End Sub, reopen:=True)
@@ -17,12 +17,12 @@ Public Class HelpTests
     Public Sub VersionsAreComparedPartByPartAndAnUpdaterThatFailsToStartIsReported()
         WithForm(Sub(form)
                      Settings.thisVersion = "1.7.10"
-                     Raise(form, "btnUpdate_Click_1")
+                     Raise(form, "btnUpdate_Click")
                      Assert.Equal({"Current version is installed."}, Messages)
 
                      Messages.Clear()
                      Settings.thisVersion = "1.7.1"
-                     Raise(form, "btnUpdate_Click_1")
+                     Raise(form, "btnUpdate_Click")
                      Assert.Equal(2, Messages.Count)
                      Assert.StartsWith("A new version is available!", Messages(0))
                      Assert.StartsWith("The file 'Updater.exe' could not be started!", Messages(1))

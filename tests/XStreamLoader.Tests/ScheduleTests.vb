@@ -37,7 +37,7 @@ Public Class ScheduleTests
                      Assert.Matches("^--config\nxstreamloaderrc\nhttps://www.twitch.tv/SomeChannel\nbest\n-o\n" & Folder & "/my records/My_Record_\d\d?_\d\d?_\d{4}__\d\d-\d\d-\d\d#\d\d\.avi\n-f$", ToolArgs("streamlink"))
                      Dim recorder As Process = Process.GetProcessById(Settings.ScheduleRecordPID)
                      ' Another tick in the start minute starts no other recorder.
-                     Raise(form, "tmrAufnahme_Tick_1")
+                     Raise(form, "tmrAufnahme_Tick")
                      Assert.Equal(recorder.Id, Settings.ScheduleRecordPID)
 
                      Dim [end] As Date = Date.Now.AddSeconds(2)

@@ -8,7 +8,7 @@ Public Class StreamInfoTests
         WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "teststream"
-                     Raise(form, "btnSend_Click")
+                     Raise(form, "btnStartStream_Click")
                      Assert.Equal("Titel: Chess Openings ( online )", form.lblSpielTitel.Text)
                      Assert.Equal("Beschreibung: Evening games", form.lblBeschreibung.Text)
                      Assert.Equal("Zuseher: 1234", form.lblViewer.Text)
@@ -21,7 +21,7 @@ Public Class StreamInfoTests
         WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Youtube"
                      form.cbStreamName.Text = "videoid"
-                     Raise(form, "btnSend_Click")
+                     Raise(form, "btnStartStream_Click")
                      Assert.Equal("Title: Tutorial", form.lblSpielTitel.Text)
                      Assert.Equal("Viewer: 78", form.lblViewer.Text)
                  End Sub)
@@ -32,7 +32,7 @@ Public Class StreamInfoTests
         WithForm(Sub(form)
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "nosuchstream"
-                     Raise(form, "btnSend_Click")
+                     Raise(form, "btnStartStream_Click")
                      Assert.True(form.tmrCheckInfoTwitch.Enabled)
                      Raise(form, "tmrCheckInfoTwitch_Tick")
                      Assert.False(form.tmrCheckInfoTwitch.Enabled)

@@ -9,7 +9,7 @@ Public Class StreamTests
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "SomeChannel [EN]"
                      form.cbQualityStream.Text = "very high"
-                     Raise(form, "btnSend_Click")
+                     Raise(form, "btnStartStream_Click")
                      Assert.True(WaitFor(Function() form.rtbLogWindow.Text.Contains("--config xstreamloaderrc https://www.twitch.tv/SomeChannel best")), form.rtbLogWindow.Text)
                  End Sub)
     End Sub
@@ -20,7 +20,7 @@ Public Class StreamTests
                      form.ckBoxCustomSourceStream.Checked = True
                      form.cbStreamName.Text = "https://video.example/live"
                      form.cbQualityStream.Text = "gering"
-                     Raise(form, "btnSend_Click")
+                     Raise(form, "btnStartStream_Click")
                      Assert.True(WaitFor(Function() form.rtbLogWindow.Text.Contains("xstreamloaderrc https://video.example/live worst")), form.rtbLogWindow.Text)
                  End Sub, "deutsch")
     End Sub
@@ -31,7 +31,7 @@ Public Class StreamTests
                      form.cbStreamLocation.Text = "Twitch"
                      form.cbStreamName.Text = "SomeChannel"
                      form.ckBoxChat.Checked = True
-                     Raise(form, "btnSend_Click")
+                     Raise(form, "btnStartStream_Click")
                      Assert.Equal("https://www.twitch.tv/somechannel/chat?popout=", ToolArgs("browser"))
 
                      Raise(form, "btnStarFavoritsStream_Click")
