@@ -380,19 +380,17 @@ Private Sub btnAddVideoPlayerPath_Click(ByVal sender As System.Object, ByVal e A
         For Each strFileName As String In .FileNames
             tbVideoPlayerPath.Text = strFileName
         
-        Dim text As String = tbVideoPlayerPath.Text
         ' The rc file always holds both paths. Picking a player rewrites it with whatever rtmpdump
         ' path is currently in its text box.
-        Dim textA As String = tbrtmpdumpPath.Text
 
-        Dim authorizationToken2 As String = "YOUR_CLIENT_ID"
+        Dim clientId As String = "YOUR_CLIENT_ID"
         
         Dim filename As String = Application.StartupPath & ".\xstreamloaderrc"
             IO.File.Delete(Application.StartupPath & ".\xstreamloaderrc")
         ' Enumerating a String yields its characters, so the file is appended one character at a
         ' time. The result is three lines, "player=", "rtmpdump=" and "http-header=Client-ID=",
         ' with no final line break.
-        For Each item As String In "player=" & tbVideoPlayerPath.Text & vbNewLine & "rtmpdump=" & tbrtmpdumpPath.Text & vbNewLine & "http-header=Client-ID=" & authorizationToken2 
+        For Each item As String In "player=" & tbVideoPlayerPath.Text & vbNewLine & "rtmpdump=" & tbrtmpdumpPath.Text & vbNewLine & "http-header=Client-ID=" & clientId 
             My.Computer.FileSystem.WriteAllText(filename, item, True)
         Next
         Next
@@ -411,10 +409,10 @@ Private Sub btnAddBrowserPath_Click(ByVal sender As System.Object, ByVal e As Sy
         .FileName = ""
         .Title = "EXE"
         .Filter = "EXE|*.exe"
-        Dim Browser As DialogResult
-        Browser = .ShowDialog()
+        Dim Dia As DialogResult
+        Dia = .ShowDialog()
         ' Cancel exits before config.ini is written.
-        If (Browser = DialogResult.Cancel) Then Exit Sub
+        If (Dia = DialogResult.Cancel) Then Exit Sub
         For Each strFileName As String In .FileNames
             tbBrowserPath.Text = strFileName
 

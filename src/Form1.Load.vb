@@ -100,11 +100,11 @@ Partial Public Class Form1
         '##########################
 
         'LIVESTREAMER CFG 
-        Dim vP7 As String = INI_ReadValueFromFile("livestreamerrc", "livestreamerrc", "", ".\config.ini")
+        Dim livestreamerrcEntry As String = INI_ReadValueFromFile("livestreamerrc", "livestreamerrc", "", ".\config.ini")
         ' Only the exact string "true" enables the option. The stored fragment ends in a space so
         ' it can be placed directly in front of the next argument. When the option is off the
         ' fragment is empty and adds nothing.
-        If vP7 = "true" Then
+        If livestreamerrcEntry = "true" Then
             ckBoxLoadlivestreamerrc.Checked = True
             My.Settings.livestreamerrc = "--config livestreamerrc "
         Else
@@ -115,10 +115,10 @@ Partial Public Class Form1
 
         '##########################
 
-        Dim vP6 As String = INI_ReadValueFromFile("docking", "docking", "", ".\config.ini")
+        Dim dockingEntry As String = INI_ReadValueFromFile("docking", "docking", "", ".\config.ini")
         ' Only the exact lower-case "true" docks the window. Any other value, including an empty
         ' or missing entry, turns TopMost off.
-        If vP6 = "true" Then
+        If dockingEntry = "true" Then
             Me.TopMost = True
             ckBoxsetForeground.Checked = True
         Else
@@ -128,12 +128,12 @@ Partial Public Class Form1
 
         '##########################
 
-        Dim vERSION1 As String = My.Settings.thisVersion
-        Dim vERSION2 As String = INI_ReadValueFromFile("version", "version", "", ".\config.ini")
+        Dim runningVersion As String = My.Settings.thisVersion
+        Dim storedVersion As String = INI_ReadValueFromFile("version", "version", "", ".\config.ini")
         ' config.ini is rewritten only when its stored version differs from the running one. After
         ' this step it carries the version that last started.
-        If Not vERSION1 = vERSION2 Then
-            INI_WriteValueToFile("version", "version", vERSION1, ".\config.ini")
+        If Not runningVersion = storedVersion Then
+            INI_WriteValueToFile("version", "version", runningVersion, ".\config.ini")
         End If
 
         '##########################
@@ -693,15 +693,15 @@ Partial Public Class Form1
 
         '#########################################################################
         'OCR CBX
-        Dim OCRSTREAM0 As String = My.Settings.OnlineCheckOwnQuality
+        Dim OwnOnlineCheck As String = My.Settings.OnlineCheckOwnQuality
         If My.Settings.Sprache = "english" Then
-            cbQualityAufnahmeOnlineCheck.Items.AddRange(New Object() {"very high", "high", "medium", "low", "1080p60", "720p60", "1080p", "720p", "480p", "360p", OCRSTREAM0})
+            cbQualityAufnahmeOnlineCheck.Items.AddRange(New Object() {"very high", "high", "medium", "low", "1080p60", "720p60", "1080p", "720p", "480p", "360p", OwnOnlineCheck})
             ' The list holds 11 entries: ten fixed ones at 0 to 9 and the saved own quality at 10.
             ' The stored index has to lie between -1 and 10, otherwise the ComboBox throws
             ' ArgumentOutOfRangeException and the rest of Load does not run.
             cbQualityAufnahmeOnlineCheck.SelectedIndex = My.Settings.OnlineCheckQualitySelectedIndex
         Else
-            cbQualityAufnahmeOnlineCheck.Items.AddRange(New Object() {"sehr hoch", "hoch", "mittel", "gering", "1080p60", "720p60", "1080p", "720p", "480p", "360p", OCRSTREAM0})
+            cbQualityAufnahmeOnlineCheck.Items.AddRange(New Object() {"sehr hoch", "hoch", "mittel", "gering", "1080p60", "720p60", "1080p", "720p", "480p", "360p", OwnOnlineCheck})
             cbQualityAufnahmeOnlineCheck.SelectedIndex = My.Settings.OnlineCheckQualitySelectedIndex
         End If
 
@@ -739,8 +739,8 @@ Partial Public Class Form1
             ' Replace drops every occurrence of the prefix, not only a leading one. With an empty
             ' file this line already throws, so neither box changes. With a single line the player
             ' path is set before the second index throws.
-            tbVideoPlayerPath.Text = LoadstringConfig(0).Replace("player=", "").ToString()
-            tbrtmpdumpPath.Text = LoadstringConfig(1).Replace("rtmpdump=", "").ToString()
+            tbVideoPlayerPath.Text = LoadstringConfig(0).Replace("player=", "")
+            tbrtmpdumpPath.Text = LoadstringConfig(1).Replace("rtmpdump=", "")
             ' Reached only when xstreamloaderrc had at least two lines; otherwise these two
             ' settings keep their previous values.
             My.Settings.Settings_LivestreamerPath = INI_ReadValueFromFile("Livestreamer", "livestreamer", "", ".\config.ini")

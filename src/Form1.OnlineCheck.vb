@@ -15,8 +15,8 @@ Partial Public Class Form1
             Dim streamid As String = My.Settings.OnlineCheckStreamID
             Dim plattform As String = My.Settings.OnlineCheckPlattform
             Dim key As String = My.Settings.OnlineCheckKey
-            Dim v As String = My.Settings.thisVersion
-            Dim page As String = "https://onlinecheck.example/api/ocv2/" & plattform & ".php?streamid=" & streamid & "&key=" & key & "&v=" & v
+            Dim version As String = My.Settings.thisVersion
+            Dim page As String = "https://onlinecheck.example/api/ocv2/" & plattform & ".php?streamid=" & streamid & "&key=" & key & "&v=" & version
             Dim request As HttpWebRequest
             Dim response As HttpWebResponse
             request = WebRequest.Create(page)
@@ -140,14 +140,14 @@ Partial Public Class Form1
                 Dim sekunde As Integer = CInt(Format(DateTime.Now, "ss"))
                 Dim jahr As Integer = CInt(Format(DateTime.Now, "yyyy"))
                 Dim DatumZeit As DateTime = New DateTime(jahr, monat, tag, stunde, minute, sekunde)
-                Dim datestring2 As String = ""
+                Dim cultureName As String = ""
                 If My.Settings.Sprache = "english" Then
-                    datestring2 = "en-US"
+                    cultureName = "en-US"
                 End If
                 If My.Settings.Sprache = "deutsch" Then
-                    datestring2 = "de-DE"
+                    cultureName = "de-DE"
                 End If
-                Dim datestring As String = DatumZeit.ToString(CultureInfo.CreateSpecificCulture(datestring2))
+                Dim datestring As String = DatumZeit.ToString(CultureInfo.CreateSpecificCulture(cultureName))
                 lblOnlineCheckInfo.ForeColor = Color.Green
                 If My.Settings.Sprache = "english" Then
                     lblOnlineCheckInfo.Text = "Online Check started! Last query: " & datestring
@@ -180,14 +180,14 @@ Partial Public Class Form1
                 Dim sekunde As Integer = CInt(Format(DateTime.Now, "ss"))
                 Dim jahr As Integer = CInt(Format(DateTime.Now, "yyyy"))
                 Dim DatumZeit As DateTime = New DateTime(jahr, monat, tag, stunde, minute, sekunde)
-                Dim datestring2 As String = ""
+                Dim cultureName As String = ""
                 If My.Settings.Sprache = "english" Then
-                    datestring2 = "en-US"
+                    cultureName = "en-US"
                 End If
                 If My.Settings.Sprache = "deutsch" Then
-                    datestring2 = "de-DE"
+                    cultureName = "de-DE"
                 End If
-                Dim datestring As String = DatumZeit.ToString(CultureInfo.CreateSpecificCulture(datestring2))
+                Dim datestring As String = DatumZeit.ToString(CultureInfo.CreateSpecificCulture(cultureName))
 
                 lblOnlineCheckInfo.ForeColor = Color.Orange
                 If My.Settings.Sprache = "english" Then
@@ -242,13 +242,13 @@ Partial Public Class Form1
         Dim qualität As String = cbQualityAufnahmeOnlineCheck.Text
         ' Colons are avoided in the time part because Windows forbids them in file names. English
         ' puts the month first, German the day.
-        Dim namen As String = Format(DateTime.Now, "dd_MM_yyyy__HH-mm-ss")
-        Dim namenEnglish As String = Format(DateTime.Now, "MM_dd_yyyy__HH-mm-ss")
+        Dim dateStamp As String = Format(DateTime.Now, "dd_MM_yyyy__HH-mm-ss")
+        Dim usDateStamp As String = Format(DateTime.Now, "MM_dd_yyyy__HH-mm-ss")
         If My.Settings.Sprache = "english" Then
-            namen = namenEnglish
+            dateStamp = usDateStamp
         End If
         If My.Settings.Sprache = "deutsch" Then
-            namen = namen
+            dateStamp = dateStamp
         End If
         Dim plattform = cbAufnahmePlattformOnlineCheck.Text
         Dim streamID As String = My.Settings.OnlineCheckStreamID
@@ -272,7 +272,7 @@ Partial Public Class Form1
         customname = customname.Replace(":", "_")
         customname = customname.Replace("*", "_")
         customname = customname.Replace("?", "_")
-        customname = customname.Replace(Chr(34), "_")
+        customname = customname.Replace(ControlChars.Quote, "_")
         customname = customname.Replace("<", "_")
         customname = customname.Replace(">", "_")
         customname = customname.Replace("|", "_")
@@ -410,22 +410,22 @@ Partial Public Class Form1
             FileFormat = ".avi"
         End If
 
-        Dim player = INI_ReadValueFromFile("Livestreamer", "livestreamer", tbLivestreamerPath.Text, ".\config.ini")
+        Dim livestreamer = INI_ReadValueFromFile("Livestreamer", "livestreamer", tbLivestreamerPath.Text, ".\config.ini")
         Dim savepath = INI_ReadValueFromFile("RecordPath", "path", tbSaveRecordPath.Text, ".\config.ini")
-        Dim rc = My.Settings.livestreamerrc
-        Dim r1 As New Random
+        Dim livestreamerrc = My.Settings.livestreamerrc
+        Dim rand As New Random
         ' Next's upper bound is exclusive, so the tag is 10 to 99. It tells apart files started
         ' within the same second.
-        Dim ID = r1.Next(10, 100)
+        Dim recordNumber = rand.Next(10, 100)
         Dim p As Process
         p = New Process
-        p.StartInfo.FileName = player
+        p.StartInfo.FileName = livestreamer
         ' The recorder setting is joined with no separator, so a non-empty value must carry its
         ' own trailing space. The quotes from QuoteArgument land in the middle of the URL token,
         ' and Windows argument parsing strips them, so the URL prefix and the stream ID arrive as
         ' one argument. The save path is also joined directly, so it must end with a path
         ' separator. An example output name is My_Record_<timestamp>#42.avi.
-        p.StartInfo.Arguments = " --config xstreamloaderrc " & rc & plattform & QuoteArgument(streamID) & " " & qualität & " -o " & QuoteArgument(savepath & customname & "_" & namen & "#" & ID & FileFormat) & " -f"
+        p.StartInfo.Arguments = " --config xstreamloaderrc " & livestreamerrc & plattform & QuoteArgument(streamID) & " " & qualität & " -o " & QuoteArgument(savepath & customname & "_" & dateStamp & "#" & recordNumber & FileFormat) & " -f"
 
         p.StartInfo.WorkingDirectory = ""
 
@@ -511,14 +511,14 @@ Partial Public Class Form1
             Dim sekunde As Integer = CInt(Format(DateTime.Now, "ss"))
             Dim jahr As Integer = CInt(Format(DateTime.Now, "yyyy"))
             Dim DatumZeit As DateTime = New DateTime(jahr, monat, tag, stunde, minute, sekunde)
-            Dim datestring2 As String = ""
+            Dim cultureName As String = ""
             If My.Settings.Sprache = "english" Then
-                datestring2 = "en-US"
+                cultureName = "en-US"
             End If
             If My.Settings.Sprache = "deutsch" Then
-                datestring2 = "de-DE"
+                cultureName = "de-DE"
             End If
-            context.RecordName = DatumZeit.ToString(CultureInfo.CreateSpecificCulture(datestring2))
+            context.RecordName = DatumZeit.ToString(CultureInfo.CreateSpecificCulture(cultureName))
             If My.Settings.Sprache = "english" Then
                 Me.Invoke(New VoidCallback(AddressOf context.AppendRecordingActive))
             End If

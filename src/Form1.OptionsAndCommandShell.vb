@@ -116,12 +116,12 @@ Partial Public Class Form1
 
         End If
 
-        Dim file_JSON As String
-        file_JSON = Application.StartupPath & "\dl-urls.txt"
+        Dim urlListFile As String
+        urlListFile = Application.StartupPath & "\dl-urls.txt"
 
         ' Opens the text file with whatever program is associated with .txt.
         Try
-            Process.Start(file_JSON)
+            Process.Start(urlListFile)
         Catch ex As Exception
 
             ' Only the exact value "english" gives English text; any other value falls back to

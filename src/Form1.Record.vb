@@ -16,8 +16,8 @@ Partial Public Class Form1
 
             Dim cbKanalRecord As String
             Dim qualityRecord As String
-            Dim cbQualityDate As String
-            Dim cbQualityUSDate As String
+            Dim dateStamp As String
+            Dim usDateStamp As String
             Dim recLocation As String
             Dim tbOwnRecordName As String
 
@@ -179,15 +179,15 @@ Partial Public Class Form1
             qualityRecord = cbQualityRecord.Text
             ' Both stamps are built, and the language picks one: day first for German, month first
             ' for English.
-            cbQualityDate = Format(Date.Now, "dd_MM_yyyy__HH-mm-ss")
-            cbQualityUSDate = Format(Date.Now, "MM_dd_yyyy__HH-mm-ss")
+            dateStamp = Format(Date.Now, "dd_MM_yyyy__HH-mm-ss")
+            usDateStamp = Format(Date.Now, "MM_dd_yyyy__HH-mm-ss")
 
             If My.Settings.Sprache = "english" Then
-                cbQualityDate = cbQualityUSDate
+                dateStamp = usDateStamp
             End If
 
             If My.Settings.Sprache = "deutsch" Then
-                cbQualityDate = cbQualityDate
+                dateStamp = dateStamp
             End If
 
 
@@ -427,7 +427,7 @@ Partial Public Class Form1
             Else
 
                 Dim strLivestreamer As String
-                Dim strQuality As String
+                Dim strLivestreamerrc As String
                 Dim strRecordPath As String
                 Dim ProcessID As Int32
 
@@ -437,12 +437,12 @@ Partial Public Class Form1
                 strRecordPath = INI_ReadValueFromFile("RecordPath", "path",
                                                       tbSaveRecordPath.Text, ".\config.ini")
 
-                strQuality = My.Settings.livestreamerrc
+                strLivestreamerrc = My.Settings.livestreamerrc
 
                 'Prevent Windows-Error
                 Dim rand As New Random
-                Dim int As Integer
-                int = rand.Next(10, 100)
+                Dim recordNumber As Integer
+                recordNumber = rand.Next(10, 100)
 
 
                 Try
@@ -450,10 +450,10 @@ Partial Public Class Form1
                     Dim Process1 As New Process()
 
                     Process1.StartInfo.FileName = strLivestreamer
-                    ' strQuality holds extra options from settings and is placed directly before
-                    ' the URL with no separator of its own. When it is not empty, it needs its own
-                    ' trailing space.
-                    Process1.StartInfo.Arguments = " --config xstreamloaderrc " & strQuality & recLocation & cbKanalRecord & " " & qualityRecord & " -o " & QuoteArgument(strRecordPath & tbOwnRecordName & "_" & cbQualityDate & "#" & int & FileFormat) & " -f"
+                    ' strLivestreamerrc holds extra options from settings and is placed directly
+                    ' before the URL with no separator of its own. When it is not empty, it needs its
+                    ' own trailing space.
+                    Process1.StartInfo.Arguments = " --config xstreamloaderrc " & strLivestreamerrc & recLocation & cbKanalRecord & " " & qualityRecord & " -o " & QuoteArgument(strRecordPath & tbOwnRecordName & "_" & dateStamp & "#" & recordNumber & FileFormat) & " -f"
                     Process1.StartInfo.WorkingDirectory = ""
                     Process1.Start()
                     ProcessID = Process1.Id
@@ -593,12 +593,12 @@ Partial Public Class Form1
 
     Private Sub cbStreamLocation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbStreamLocation.SelectedIndexChanged
 
-        Dim Quellung As String
-        Quellung = cbStreamLocation.Text
+        Dim location As String
+        location = cbStreamLocation.Text
 
         ' Chat is switched off and unticked for platforms without chat support and for any custom
         ' source. For other platforms it is only re-enabled, and it stays unticked.
-        If Quellung = "Dailymotion" Or Quellung = "Youtube" Or Quellung = "MLG.tv" Or ckBoxCustomSourceStream.Checked = True Then
+        If location = "Dailymotion" Or location = "Youtube" Or location = "MLG.tv" Or ckBoxCustomSourceStream.Checked = True Then
             ckBoxChat.Enabled = False
             ckBoxChat.Checked = False
         Else

@@ -342,14 +342,11 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub StartAufnahmeStreamlink()
 
-        Dim useridraw As String = My.Settings.AufnahmeID
-
         'remove string between [ ] 
-        Dim userid As String = useridraw
+        Dim userid As String = My.Settings.AufnahmeID
         ' Removes bracketed tags made of letters, digits, underscore or whitespace, for example
         ' "channel[EN]" becomes "channel". Brackets holding other characters stay.
         userid = System.Text.RegularExpressions.Regex.Replace(userid, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
-        useridraw = userid
 
         Dim plattform As String = My.Settings.AufnahmePlattform
         Dim qualität As String = My.Settings.AufnahmeQualität
@@ -444,7 +441,7 @@ Partial Public Class Form1
 
         Dim Livestreamer As String = INI_ReadValueFromFile("Livestreamer", "livestreamer", tbLivestreamerPath.Text, ".\config.ini")
         Dim savepath As String = INI_ReadValueFromFile("RecordPath", "path", tbSaveRecordPath.Text, ".\config.ini")
-        Dim otherrc As String = My.Settings.livestreamerrc
+        Dim livestreamerrc As String = My.Settings.livestreamerrc
         Dim getrecordnumber As Integer
 
         Dim newRandom As New Random()
@@ -457,21 +454,21 @@ Partial Public Class Form1
         Dim procRec As New Process
 
         procRec.StartInfo.FileName = Livestreamer
-        ' The arguments are joined without separators. otherrc must be empty or end in a space,
-        ' savepath must end in a path separator, and only the output file is quoted. Example:
+        ' The arguments are joined without separators. livestreamerrc must be empty or end in a
+        ' space, savepath must end in a path separator, and only the output file is quoted. Example:
         ' " --config xstreamloaderrc <platform prefix>name best -o
         ' "<savepath>My_Record_<stamp>#42.avi" -f".
-        procRec.StartInfo.Arguments = " --config xstreamloaderrc " & otherrc & plattform & userid & " " & qualität & " -o " & QuoteArgument(savepath & OwnRecordFileName & "_" & datestampday & "#" & getrecordnumber & FileFormat) & " -f"
+        procRec.StartInfo.Arguments = " --config xstreamloaderrc " & livestreamerrc & plattform & userid & " " & qualität & " -o " & QuoteArgument(savepath & OwnRecordFileName & "_" & datestampday & "#" & getrecordnumber & FileFormat) & " -f"
         procRec.StartInfo.WorkingDirectory = ""
 
-        Dim siteLivestreamerPID As Integer
+        Dim recordPID As Integer
 
         Try
             procRec.Start()
-            siteLivestreamerPID = procRec.Id
+            recordPID = procRec.Id
             ' The PID is kept in settings so the stop at the end time can find the process. Only
             ' the most recent start is tracked, so a second start replaces the first PID.
-            My.Settings.ScheduleRecordPID = siteLivestreamerPID
+            My.Settings.ScheduleRecordPID = recordPID
             procRec.Dispose()
 
         Catch ex As Exception When TypeOf ex Is System.ComponentModel.Win32Exception OrElse TypeOf ex Is InvalidOperationException

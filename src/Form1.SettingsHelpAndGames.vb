@@ -26,23 +26,21 @@ Partial Public Class Form1
 
                     tbrtmpdumpPath.Text = FullPath
 
-                    Dim pp As String = tbVideoPlayerPath.Text
-                    Dim rp As String = tbrtmpdumpPath.Text
-                    Dim shc As String = "YOUR_TWITCH_CLIENT_ID"
-                    Dim savepath As String = "" & Application.StartupPath & ".\xstreamloaderrc"
+                    Dim clientId As String = "YOUR_TWITCH_CLIENT_ID"
+                    Dim savepath As String = Application.StartupPath & ".\xstreamloaderrc"
 
                     ' The config is rebuilt by appending below, so removing the old file first is
                     ' what makes it start empty. File.Delete does not throw when the file is
                     ' absent.
-                    File.Delete("" & Application.StartupPath & ".\xstreamloaderrc")
+                    File.Delete(Application.StartupPath & ".\xstreamloaderrc")
 
                     ' This produces three CRLF-separated key=value lines (player, rtmpdump,
                     ' http-header) with no trailing line break. The player value is taken from the
                     ' player box as it currently stands.
-                    Dim inp As String = "player=" & tbVideoPlayerPath.Text & vbCrLf & "rtmpdump=" & tbrtmpdumpPath.Text & vbCrLf & "http-header=Client-ID=" & shc & ""
+                    Dim rcText As String = "player=" & tbVideoPlayerPath.Text & vbCrLf & "rtmpdump=" & tbrtmpdumpPath.Text & vbCrLf & "http-header=Client-ID=" & clientId
                     ' Each character is appended in a separate write call, so a failure part-way
                     ' leaves a partial file.
-                    For Each sChar As String In inp
+                    For Each sChar As String In rcText
                         My.Computer.FileSystem.WriteAllText(savepath, sChar, True)
                     Next
                 Next
@@ -321,9 +319,9 @@ Partial Public Class Form1
 
         End With
         If My.Settings.Sprache = "english" Then
-            SaveListViewItems(ListView1, "" & Application.StartupPath & "\favorites_games.txt")
+            SaveListViewItems(ListView1, Application.StartupPath & "\favorites_games.txt")
         ElseIf My.Settings.Sprache = "deutsch" Then
-            SaveListViewItems(ListView1, "" & Application.StartupPath & "\favorites_games.txt")
+            SaveListViewItems(ListView1, Application.StartupPath & "\favorites_games.txt")
         End If
     End Sub
 
@@ -345,7 +343,7 @@ Partial Public Class Form1
                 Next
             End If
             ' The list is saved even when the user answers No.
-            SaveListViewItems(ListView1, "" & Application.StartupPath & "\favorites_games.txt")
+            SaveListViewItems(ListView1, Application.StartupPath & "\favorites_games.txt")
         ElseIf My.Settings.Sprache = "deutsch" Then
             If MsgBox("Ausgewählte löschen?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Dim selected As New List(Of Object)
@@ -357,7 +355,7 @@ Partial Public Class Form1
                     ListView1.Items.Remove(item)
                 Next
             End If
-            SaveListViewItems(ListView1, "" & Application.StartupPath & "\favorites_games.txt")
+            SaveListViewItems(ListView1, Application.StartupPath & "\favorites_games.txt")
         End If
     End Sub
 
@@ -479,15 +477,12 @@ Partial Public Class Form1
 
         ' Retrieve Informations
         Dim shStreamID As String = My.Settings.letzteIDSmashcast
-        Dim tmpStreamID As String
         Dim thisVersion As String = My.Settings.thisVersion
 
-        tmpStreamID = shStreamID
         ' This strips every bracketed run of letters, digits, underscores or whitespace. For
         ' example, "abc[1080p] [HD]" becomes "abc " because the space between the brackets stays.
         ' An ID made only of such tags becomes empty and skips the request below.
-        tmpStreamID = Regex.Replace(tmpStreamID, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
-        shStreamID = tmpStreamID
+        shStreamID = Regex.Replace(shStreamID, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
 
         ' An empty ID sends no request and leaves the labels unchanged.
         If shStreamID = String.Empty Then
@@ -505,17 +500,17 @@ Partial Public Class Form1
             ' Each pattern is greedy, and "." stops at a line break, so a match runs to the last
             ' "</div>" on the same line. When a pattern does not match, the group yields "", so
             ' the label shows an empty value.
-            Dim doTitle As New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
-            Dim title As String = doTitle.Match(Content).Groups("string").ToString()
+            Dim titleRegex As New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
+            Dim title As String = titleRegex.Match(Content).Groups("string").ToString()
 
-            Dim doStr As New Regex("\<div id=\""description\""\>(?<string>(.*))\<\/div\>")
-            Dim desc As String = doStr.Match(Content).Groups("string").ToString()
+            Dim descRegex As New Regex("\<div id=\""description\""\>(?<string>(.*))\<\/div\>")
+            Dim desc As String = descRegex.Match(Content).Groups("string").ToString()
 
-            Dim doView As New Regex("\<div id=\""viewer\""\>(?<string>(.*))\<\/div\>")
-            Dim viewer As String = doView.Match(Content).Groups("string").ToString()
+            Dim viewerRegex As New Regex("\<div id=\""viewer\""\>(?<string>(.*))\<\/div\>")
+            Dim viewer As String = viewerRegex.Match(Content).Groups("string").ToString()
 
-            Dim doStatus As New Regex("\<div id=\""status\""\>(?<string>(.*))\<\/div\>")
-            Dim status As String = doStatus.Match(Content).Groups("string").ToString()
+            Dim statusRegex As New Regex("\<div id=\""status\""\>(?<string>(.*))\<\/div\>")
+            Dim status As String = statusRegex.Match(Content).Groups("string").ToString()
 
             ' String Replacing
             title = title.Replace("&amp;", "+")
@@ -533,7 +528,7 @@ Partial Public Class Form1
             title = title.Replace("&ouml;", "ö")
             title = title.Replace("&ouml;", "ö")
             title = title.Replace("&szlig;", "ß")
-            title = title.Replace("&quot;", Chr(34))
+            title = title.Replace("&quot;", ControlChars.Quote)
 
             ' The stored last values are only cleared when empty, never updated with new text.
             If title = String.Empty Then

@@ -342,16 +342,10 @@ Partial Public Class Form1
 
         modifiedString = Trim(cbStreamName.Text)
 
-        Dim expression As String
-
-        expression = modifiedString
-
         ' This removes any bracketed group of letters, digits, underscores or whitespace anywhere
         ' in the name. For example, "name [HD 60]" becomes "name " because the Trim above runs
         ' before this.
-        expression = Regex.Replace(expression, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
-
-        modifiedString = expression
+        modifiedString = Regex.Replace(modifiedString, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
 
 
         Dim location As String = cbStreamLocation.Text
@@ -369,13 +363,13 @@ Partial Public Class Form1
         End If
 
 
-        Dim bStr As String = INI_ReadValueFromFile("Browser", "browser", tbBrowserPath.Text, ".\config.ini")
+        Dim browserPath As String = INI_ReadValueFromFile("Browser", "browser", tbBrowserPath.Text, ".\config.ini")
 
         If ckBoxChat.Checked = True Then
 
-            Dim l As New Process
+            Dim chatProcess As New Process
 
-            l.StartInfo.FileName = bStr
+            chatProcess.StartInfo.FileName = browserPath
 
             ' Chat URLs exist only for Gaming.Youtube, Smashcast and Twitch, which is why the chat
             ' box is disabled for the other locations.
@@ -383,28 +377,28 @@ Partial Public Class Form1
 
                 ' The name is escaped so it cannot add path segments or query parameters to the
                 ' chat URL.
-                l.StartInfo.Arguments = "https://www.youtube.com/live_chat?is_popout=1&v=" & Uri.EscapeDataString(modifiedString)
+                chatProcess.StartInfo.Arguments = "https://www.youtube.com/live_chat?is_popout=1&v=" & Uri.EscapeDataString(modifiedString)
 
             ElseIf location = "Smashcast" Then
 
-                l.StartInfo.Arguments = "https://www.smashcast.tv/embed/chat/" & Uri.EscapeDataString(modifiedString)
+                chatProcess.StartInfo.Arguments = "https://www.smashcast.tv/embed/chat/" & Uri.EscapeDataString(modifiedString)
 
             ElseIf location = "Twitch" Then
 
-                l.StartInfo.Arguments = "https://www.twitch.tv/" & Uri.EscapeDataString(modifiedString) & "/chat?popout="
+                chatProcess.StartInfo.Arguments = "https://www.twitch.tv/" & Uri.EscapeDataString(modifiedString) & "/chat?popout="
 
             End If
 
 
             ' With no browser configured, the chat is not opened and no message is shown.
-            If bStr = String.Empty Then
+            If browserPath = String.Empty Then
 
 
             Else
 
                 Try
-                    l.StartInfo.WorkingDirectory = ""
-                    l.Start()
+                    chatProcess.StartInfo.WorkingDirectory = ""
+                    chatProcess.Start()
                 Catch ex As System.ComponentModel.Win32Exception
 
                     If My.Settings.Sprache = "english" Then
@@ -469,16 +463,16 @@ Partial Public Class Form1
 
     Private Sub rtbLogWindow_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles rtbLogWindow.LinkClicked
 
-        Dim bStr As String = INI_ReadValueFromFile("Browser", "browser", tbBrowserPath.Text, ".\config.ini")
+        Dim browserPath As String = INI_ReadValueFromFile("Browser", "browser", tbBrowserPath.Text, ".\config.ini")
 
         ' With no browser configured, clicking a link does nothing.
-        If bStr = String.Empty Then
+        If browserPath = String.Empty Then
             Exit Sub
         End If
 
         Dim p As New Process
 
-        p.StartInfo.FileName = bStr
+        p.StartInfo.FileName = browserPath
         ' The link is wrapped in quotes and any double quote inside it becomes %22. The whole link
         ' then reaches the browser as one argument and cannot end the quoting early.
         p.StartInfo.Arguments = ControlChars.Quote & Replace(e.LinkText, ControlChars.Quote, "%22") & ControlChars.Quote

@@ -26,9 +26,9 @@ Partial Public Class Form1
             ' statuses. The empty handler below then leaves all labels as they were. Other
             ' exception types are not caught here.
             Dim getresponse As HttpWebResponse = newrequest.GetResponse()
-            Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
+            Dim reader As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
-            Dim returnData As String = str.ReadToEnd
+            Dim returnData As String = reader.ReadToEnd
             getresponse.Close()
 
             ' "." does not match a newline here, so a div and its closing tag must sit on one
@@ -114,9 +114,9 @@ Partial Public Class Form1
         Try
             Dim newrequest As HttpWebRequest = System.Net.WebRequest.Create("https://streaminfo.example/api/twitch.php?streamid=" + id + "&v=" + version)
             Dim getresponse As HttpWebResponse = newrequest.GetResponse()
-            Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
+            Dim reader As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
-            Dim returnData As String = str.ReadToEnd
+            Dim returnData As String = reader.ReadToEnd
             getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
@@ -200,9 +200,9 @@ Partial Public Class Form1
         Try
             Dim newrequest As HttpWebRequest = System.Net.WebRequest.Create("https://streaminfo.example/api/youtube.php?streamid=" + id + "&v=" + version)
             Dim getresponse As HttpWebResponse = newrequest.GetResponse()
-            Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
+            Dim reader As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
-            Dim returnData As String = str.ReadToEnd
+            Dim returnData As String = reader.ReadToEnd
             getresponse.Close()
 
             ' The video variant reads no status, so its title label has no parenthesised part and
@@ -275,9 +275,9 @@ Partial Public Class Form1
         Try
             Dim newrequest As HttpWebRequest = System.Net.WebRequest.Create("https://streaminfo.example/api/smashcast.php?streamid=" + id + "&v=" + version)
             Dim getresponse As HttpWebResponse = newrequest.GetResponse()
-            Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
+            Dim reader As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
-            Dim returnData As String = str.ReadToEnd
+            Dim returnData As String = reader.ReadToEnd
             getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
@@ -357,9 +357,9 @@ Partial Public Class Form1
         Try
             Dim newrequest As HttpWebRequest = System.Net.WebRequest.Create("https://streaminfo.example/api/gaming_yt.php?streamid=" + id + "&v=" + version)
             Dim getresponse As HttpWebResponse = newrequest.GetResponse()
-            Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
+            Dim reader As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
-            Dim returnData As String = str.ReadToEnd
+            Dim returnData As String = reader.ReadToEnd
             getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
@@ -437,9 +437,9 @@ Partial Public Class Form1
         Try
             Dim newrequest As HttpWebRequest = System.Net.WebRequest.Create("https://streaminfo.example/api/twitch.php?streamid=" + id + "&v=" + version)
             Dim getresponse As HttpWebResponse = newrequest.GetResponse()
-            Dim str As StreamReader = New StreamReader(getresponse.GetResponseStream)
+            Dim reader As StreamReader = New StreamReader(getresponse.GetResponseStream)
 
-            Dim returnData As String = str.ReadToEnd
+            Dim returnData As String = reader.ReadToEnd
             getresponse.Close()
 
             Dim titleRegex As Regex = New Regex("\<div id=\""gametitle\""\>(?<string>(.*))\<\/div\>")
