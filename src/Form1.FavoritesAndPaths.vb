@@ -39,31 +39,29 @@ Dim text As String = tbUserFavorites.Text
     Next
     
     ' Reads use the file just written in the program folder.
-    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
-    
     ' Each picker has its own Try so that a failed read leaves only that picker empty. Clear has
     ' already run before the read, and the other pickers are still tried.
     Try
         cbStreamName.Items.Clear()
-        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbRecordName.Items.Clear()
-        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbAufnahmeID.Items.Clear()
-        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbRecordNameOnlineCheck.Items.Clear()
-        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))           
+        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(filename))           
     Catch ex As Exception
     End Try
     
@@ -97,29 +95,27 @@ Private Sub tbUserFavorites_KeyDown(ByVal sender As System.Object, ByVal e As Sy
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
 
-    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
-    
     Try
         cbStreamName.Items.Clear()
-        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbRecordName.Items.Clear()
-        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbAufnahmeID.Items.Clear()
-        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
 
     Try
         cbRecordNameOnlineCheck.Items.Clear()
-        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     End If
@@ -158,11 +154,9 @@ Dim text As String = cbStreamName.Text
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
     
-    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
-    
     Try
         cbStreamName.Items.Clear()
-        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(filename))
         ' Opens the refilled list so the new entry is visible right away.
         cbStreamName.DroppedDown = True
     Catch ex As Exception
@@ -170,19 +164,19 @@ Dim text As String = cbStreamName.Text
     
     Try
         cbRecordName.Items.Clear()
-        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbAufnahmeID.Items.Clear()
-        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
 
     Try
         cbRecordNameOnlineCheck.Items.Clear()
-        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))           
+        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(filename))           
     Catch ex As Exception
     End Try
     
@@ -219,30 +213,28 @@ Dim text As String = cbRecordName.Text
         My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
     Next
     
-    Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
-    
     Try
         cbStreamName.Items.Clear()
-        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
     
     Try
         cbRecordName.Items.Clear()
-        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(filename))
         cbRecordName.DroppedDown = True
     Catch ex As Exception
     End Try
     
     Try
         cbAufnahmeID.Items.Clear()
-        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+        cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(filename))
     Catch ex As Exception
     End Try
 
     Try
         cbRecordNameOnlineCheck.Items.Clear()
-        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))           
+        cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(filename))           
     Catch ex As Exception
     End Try
     
@@ -278,29 +270,27 @@ Private Sub btnDeleteFavorits_Click(ByVal sender As System.Object, ByVal e As Sy
                 My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
             Next
             
-            Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
-            
             Try
                 cbStreamName.Items.Clear()
-                cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+                cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(filename))
             Catch ex As Exception
             End Try
             
             Try
                 cbRecordName.Items.Clear()
-                cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+                cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(filename))
             Catch ex As Exception
             End Try
             
             Try
                 cbAufnahmeID.Items.Clear()
-                cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+                cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(filename))
             Catch ex As Exception
             End Try
 
             Try
                 cbRecordNameOnlineCheck.Items.Clear()
-                cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))           
+                cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(filename))           
             Catch ex As Exception
             End Try
         Else
@@ -326,29 +316,27 @@ Private Sub btnDeleteFavorits_Click(ByVal sender As System.Object, ByVal e As Sy
                 My.Computer.FileSystem.WriteAllText(filename, item & vbNewLine, True)
             Next
             
-            Dim text_favorits As String = Application.StartupPath & ".\favorites.txt"
-            
             Try
                 cbStreamName.Items.Clear()
-                cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+                cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(filename))
             Catch ex As Exception
             End Try
             
             Try
                 cbRecordName.Items.Clear()
-                cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+                cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(filename))
             Catch ex As Exception
             End Try
             
             Try
                 cbAufnahmeID.Items.Clear()
-                cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))
+                cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(filename))
             Catch ex As Exception
             End Try
 
             Try
                 cbRecordNameOnlineCheck.Items.Clear()
-                cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(text_favorits))           
+                cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(filename))           
             Catch ex As Exception
             End Try
                 

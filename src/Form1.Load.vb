@@ -851,12 +851,10 @@ Partial Public Class Form1
         '-------------------------------------------------------------------
         'letzte werte aus favprites laden
 
-        Dim favFileS As String = Application.StartupPath & ".\favorites.txt"
-
         Try
             ' Any error is swallowed and the list stays empty.
             cbStreamName.Items.Clear()
-            cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(favFileS))
+            cbStreamName.Items.AddRange(System.IO.File.ReadAllLines(favFile))
         Catch ex As Exception
 
         End Try
@@ -868,7 +866,7 @@ Partial Public Class Form1
             ' Each list reads the file on its own and is cleared first, so it offers only the
             ' file's lines.
             cbRecordName.Items.Clear()
-            cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(favFileS))
+            cbRecordName.Items.AddRange(System.IO.File.ReadAllLines(favFile))
         Catch ex As Exception
 
 
@@ -876,7 +874,7 @@ Partial Public Class Form1
 
         Try
             cbAufnahmeID.Items.Clear()
-            cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(favFileS))
+            cbAufnahmeID.Items.AddRange(System.IO.File.ReadAllLines(favFile))
         Catch ex As Exception
 
 
@@ -884,7 +882,7 @@ Partial Public Class Form1
 
         Try
             cbRecordNameOnlineCheck.Items.Clear()
-            cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(favFileS))
+            cbRecordNameOnlineCheck.Items.AddRange(System.IO.File.ReadAllLines(favFile))
         Catch ex As Exception
 
 

@@ -21,15 +21,11 @@ Partial Public Class Form1
             Dim recLocation As String
             Dim tbOwnRecordName As String
 
-            Dim tbDerText As String = cbRecordName.Text
-            Dim tbDerTextOhneName As String
             Dim regexPat As String
 
-            tbDerTextOhneName = tbDerText
             ' Bracketed tags are cut out of the channel text before it becomes part of the URL.
             ' For example "somechannel [EN]" becomes "somechannel " with the trailing space kept.
-            tbDerTextOhneName = System.Text.RegularExpressions.Regex.Replace(tbDerTextOhneName, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
-            cbKanalRecord = tbDerTextOhneName
+            cbKanalRecord = System.Text.RegularExpressions.Regex.Replace(cbRecordName.Text, "\[[\d\w\s]*\]", "", RegexOptions.IgnoreCase)
 
             ' Save it to LASTUSED Kanal.
             My.Settings.letzteQuelleRecord = cbRecordLocation.Text
